@@ -24,10 +24,10 @@ Public Class Frm_BCInterface
         WriteValue()
     End Sub
     Private Sub Frm_BCInterface_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Output_BC_C = ParaSet.Output_C
-        ' Entry 1 is relabelled as reserved for this screen.
+        Output_BC_C = ParaSet.Output_C.Clone()
+        ' Entry 1 is relabelled as reserved for this screen, on copies of the lists.
         Output_BC_C(1) = "001 保留"
-        Output_BC_E = ParaSet.Output_E
+        Output_BC_E = ParaSet.Output_E.Clone()
         Output_BC_E(1) = "001 Reserved"
         combs1 = {ComboBox1, ComboBox3, ComboBox5, ComboBox7, ComboBox9, ComboBox11, ComboBox13, ComboBox15, ComboBox17, ComboBox19, ComboBox21, ComboBox23, ComboBox25, ComboBox27, ComboBox29, ComboBox31}
         combs2 = {ComboBox2, ComboBox4, ComboBox6, ComboBox8, ComboBox10, ComboBox12, ComboBox14, ComboBox16, ComboBox18, ComboBox20, ComboBox22, ComboBox24, ComboBox26, ComboBox28, ComboBox30, ComboBox32}

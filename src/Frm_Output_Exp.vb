@@ -252,15 +252,22 @@ Public Class Frm_Output_Exp
         End Select
 
 
-        ' Only item 1 of the function list opens the per-channel user dialog.
-        If Combox1.SelectedIndex = 1 And Frm_Output_DOUT16_User.Visible = False Then
-            Frm_Output_DOUT16_User.ShowDialog()
+        ' Only item 1 of the function list opens the per-channel user dialog, a new instance each
+        ' time: a form loads its channel only once.
+        If Combox1.SelectedIndex = 1 Then
+            Using f As New Frm_Output_DOUT16_User
+                f.ShowDialog()
+            End Using
         End If
         Display_Str = False
     End Sub
 
     Private Sub Print_Label_Button_Click(sender As Object, e As EventArgs) Handles Print_Label_Button.Click
-        Print_label.ShowDialog()
+        ' The labels are printed from IndataConfig_SYDETIX, so the page is stored first.
+        WriteValue()
+        Using f As New Print_label
+            f.ShowDialog()
+        End Using
     End Sub
     Private Sub RadioButton2_CheckedChanged(RadioButtonNum As RadioButton)
         ' "RadioButton" is 11 characters. Alarm buttons are even: RadioButton6 gives 6 \ 2 - 1 =

@@ -55,13 +55,11 @@ Public Class Frm_StatusInterface
     '* Return         : None
     '*****************************************************************************
     Private Sub Frm_StatusInterface_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Output_BC_C = ParaSet.Output_C
-        ' Arrays are reference types, so this changes entry 1 of ParaSet.Output_C itself, as seen
-        ' by every other user of that array.
+        ' Copies, so that relabelling entry 1 leaves ParaSet.Output_C/E as the other pages see them.
+        Output_BC_C = ParaSet.Output_C.Clone()
         Output_BC_C(1) = "001 保留"
 
-        Output_BC_E = ParaSet.Output_E
-        ' Same as above for ParaSet.Output_E.
+        Output_BC_E = ParaSet.Output_E.Clone()
         Output_BC_E(1) = "001 Reserved"
 
         combs1 = New ComboBox() {ComboBox1, ComboBox3, ComboBox5, ComboBox7, ComboBox9, ComboBox11, ComboBox13, ComboBox15, ComboBox17, ComboBox19, ComboBox21, ComboBox23, ComboBox25, ComboBox27, ComboBox29, ComboBox31}

@@ -757,10 +757,11 @@ Public Class Frm_curve
         ' IsLoad is held False so that filling the boxes does not run the per-value handlers.
         ' Refurbish_display redraws once at the end.
         IsLoad = False
-        ' Defaults are held in tenths of the X unit. 200 is shown as 20 and 40 as 4.
+        ' 4-20mA defaults are held in tenths of a mA (200 is shown as 20) and 0-5V ones in
+        ' hundredths of a volt (500 is shown as 5.0).
         XBase = 10
         If CurveDefine.Curve_DefineName = _Curve_DefineName.自定义0_5V Then
-            XBase = 10
+            XBase = 100
         End If
 
         For i = 0 To 7
