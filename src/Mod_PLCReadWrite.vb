@@ -77,8 +77,8 @@ Module Mod_PLCReadWrite
         If ReadPLCData(ModAddr, 3, PLC_Addr_ReadData, 2) = False Then WorkNum = 0 : Return False
         ' The count is little-endian: &H20,&H03 gives 800. Counts above 800 are rejected because
         ' PLC_Logic_Data holds rows 0-799 only.
+        If CInt(tempPLCData(0)) + CInt(tempPLCData(1)) * 256 > 800 Then Return False
         PLC_Count = CInt(tempPLCData(0)) + CInt(tempPLCData(1)) * 256
-        If PLC_Count > 800 Then Return False
         frmmain.ToolStripProgressBar1.Value = 5 '进度条
 
         'Read PLC Timer Counter Function

@@ -248,8 +248,22 @@ Partial Public Class PLC_OUT_Node
         NewNode.AlarmValue = Me.AlarmValue
         NewNode.FunValue = Me.FunValue
         NewNode.TimerValue = Me.TimerValue
+        NewNode.ParaAddress = Me.ParaAddress
+        NewNode.ParaValue = Me.ParaValue
     End Sub
 #Region "Drag Handle"
+    ''' <summary>
+    ''' Arms a drag: Pic1_MouseMove starts it once the pointer leaves a DragSize box around the
+    ''' press. The node becomes the current one (red), and a preview left by an earlier drag is
+    ''' forgotten.
+    ''' </summary>
+    Private Sub Pic1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Dim DragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - (DragSize.Width \ 2), e.Y - (DragSize.Height \ 2)), DragSize)
+        DragNode = Nothing
+        CurrentOUT = Me
+        CommonFun.SetGridBackground(Me.Parent)
+    End Sub
     Private Sub Pic1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic1.MouseMove, pic2.MouseMove
         'Mouse Down Then,apply Drag Drop event
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
@@ -369,6 +383,21 @@ Partial Public Class PLC_OUT_Node
                 DragNode.DeleteMyself()
             End If
         End If
+    End Sub
+    ''' <summary>
+    ''' Places the preview that Pic1_DragEnter put behind this node (DragNode): in a move the
+    ''' original node is deleted, the preview becomes the current node and the ladder is laid out
+    ''' again. A preview already taken away by DragLeave places nothing.
+    ''' </summary>
+    Private Sub Pic1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+        If DragNode = Nothing Then Exit Sub
+        If PLC_InfoClass.PLC_OUT_NodeList.Contains(DragNode) Then
+            If e.Effect = DragDropEffects.Move Then DragNode.CopyDragNodeSource.DeleteMyself()
+            CurrentOUT = DragNode
+        End If
+        DragNode = Nothing
+        PLC_InfoClass.CreateOUTLadder()
+        CommonFun.SetGridBackground(Me.Parent)
     End Sub
     Private Sub pic2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pic1.DoubleClick, pic2.DoubleClick, LblTop.DoubleClick
         ' EditNode is set before the modal dialog opens, so the dialog works on this node.
