@@ -242,4 +242,36 @@ Public Class PlcTests
             PLC_OUT_Node.DragNode = Nothing
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The page's check boxes drive the polling loop: WritePLC (armed again before each Write
+    ''' Config, which clears it), ReadPLCDebugData, and EditPLC while the page is open.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePageSetsThePLCCommandsOfThePollingLoop()
+        Dim Page As Frm_PLC = Global.SYDETIX.My.MyProject.Forms.Frm_PLC
+        Define.USB_Com = True
+        Try
+            Page.Show()
+            Assert.True(Define.ComCmd.EditPLC)
+            Page.CheckBox1.Checked = True
+            Page.CheckBox2.Checked = True
+            Assert.True(Define.ComCmd.WritePLC)
+            Assert.True(Define.ComCmd.ReadPLCDebugData)
+
+            Define.ComCmd.WritePLC = False                  ' as a finished write leaves it
+            Define.ReadWriteFlag = 2                        ' as the next Write Config starts
+            Page.Enabled = False
+            Page.Enabled = True
+            Assert.True(Define.ComCmd.WritePLC)
+
+            Page.Close()
+            Assert.False(Define.ComCmd.EditPLC)
+            Assert.False(Define.ComCmd.ReadPLCDebugData)
+        Finally
+            Page.Close()
+            Define.ComCmd.WritePLC = False
+            Define.USB_Com = False
+        End Try
+    End Sub
 End Class
