@@ -101,6 +101,12 @@ Module Define
     Public Const HMC9000_PYMAX As Integer = 15266
 
     Public Const MIO14_PY1 As Integer = 134
+    ''' <summary>
+    ''' Upper bound (not count) of the SYDETIX configuration tables, and the MIO14 table's word
+    ''' count.
+    ''' </summary>
+    Public Const TotalConfigNum As Integer = HMC9000_PYMAX - 1
+    Public Const TypeMIO14configNum As Integer = MIO14_PY1
 
     Public Const JZ_PY1 As Integer = 30
 
@@ -248,6 +254,47 @@ Module Define
     Public ByteNum As String = ""
 
     Public ReadWriteFlag As Byte
+    ''' <summary>
+    ''' Values of ReadWriteFlag: 1 when a page reloads from IndataConfig after a read, 2 when it
+    ''' stores into IndataConfig before a write, 0 once the page has done so.
+    ''' </summary>
+    Public Enum ComFunctionCode As Byte
+        None = 0
+        ReadOutput = 1
+        WriteOutput = 2
+    End Enum
+    Public Enum READ_WRITE_FLAG As Byte
+        NONE_STATUS = ComFunctionCode.None
+        READ_CONFIG_DATA = ComFunctionCode.ReadOutput
+        WRITE_CONFIG_DATA = ComFunctionCode.WriteOutput
+    End Enum
+    ''' <summary>
+    ''' First string slot of the 14 outputs.
+    ''' </summary>
+    Public Enum Config_Str_Addr
+        Output = String_Config.HMC9000_Output1
+    End Enum
+    ''' <summary>
+    ''' Start of the 14 outputs x 10 words in IndataConfig_SYDETIX (register 7500).
+    ''' </summary>
+    Public Enum IndataConfigAddr_SYDETIX
+        Output = HMC9000_PY6
+    End Enum
+    ''' <summary>
+    ''' First word of an output record: 500 outputs an alarm item, 1 is the user-named function.
+    ''' </summary>
+    Public Enum OutputFlag
+        AlarmFlag = 500
+        FunctionFlag = 1
+    End Enum
+    Public Enum SELECT_LANGUAGE
+        CN = Language.简体中文
+        EN = Language.英文
+    End Enum
+    ''' <summary>
+    ''' Index of the language in InitValue and InitStr.
+    ''' </summary>
+    Public Const info_Language As Integer = 1
 
     Public Wi As Short = 0
     Public Si As Short = 0

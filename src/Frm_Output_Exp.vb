@@ -12,14 +12,14 @@ Public Class Frm_Output_Exp
 
     Private Sub Frm_Output_Exp_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         ' Flag 1 reloads the controls from the configuration and flag 2 stores them into it.
-        If g_ReadWriteFlag = 1 Then
+        If ReadWriteFlag = 1 Then
             ReadValue()
-        ElseIf g_ReadWriteFlag = 2 Then
+        ElseIf ReadWriteFlag = 2 Then
             WriteValue()
         End If
 
         ' The flag is reset so that a later Enabled toggle does not repeat the read or write.
-        g_ReadWriteFlag = 0
+        ReadWriteFlag = 0
     End Sub
     Private Sub Frm_Output_Exp_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the form always stores the current control state back into the configuration.

@@ -2,6 +2,18 @@ Imports System.Windows.Forms
 
 Partial Module Initial_Value
 
+    ''' <summary>
+    ''' Kind of action channel stored in ActionType. Numbering starts at 1, so a slot that
+    ''' HGM_Action_Init leaves unset (0) matches none of them.
+    ''' </summary>
+    Public Enum EnumActionType As Byte
+        SW = 1
+        ANALOG = 2
+        CONTROL = 3
+        LED = 4
+        LOGICKEY = 5
+    End Enum
+
     Public Sub HGM_Action_Init()
 
         ' Upper bound 3343 gives indices 0 to 3343; entries 0-31 and 3328-3343 stay 0.
