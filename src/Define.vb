@@ -102,10 +102,12 @@ Module Define
 
     Public Const MIO14_PY1 As Integer = 134
     ''' <summary>
-    ''' Upper bound (not count) of the SYDETIX configuration tables, and the MIO14 table's word
-    ''' count.
+    ''' Upper bound, not count, of the SYDETIX configuration tables (indices 0 to 15265).
     ''' </summary>
     Public Const TotalConfigNum As Integer = HMC9000_PYMAX - 1
+    ''' <summary>
+    ''' Word count of the MIO14 configuration table (indices 0 to 133).
+    ''' </summary>
     Public Const TypeMIO14configNum As Integer = MIO14_PY1
 
     Public Const JZ_PY1 As Integer = 30
