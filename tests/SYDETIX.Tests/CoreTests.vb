@@ -7,7 +7,7 @@ Public Class CoreTests
     ''' A Modbus TCP server on 127.0.0.1: reads each 12-byte request, keeps it and writes what
     ''' reply(request) gives, piece by piece.
     ''' </summary>
-    Private Shared Function Serve(requests As List(Of Byte()), reply As Func(Of Byte(), Byte()())) As Integer
+    Friend Shared Function Serve(requests As List(Of Byte()), reply As Func(Of Byte(), Byte()())) As Integer
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim t As New Thread(Sub()
@@ -37,7 +37,7 @@ Public Class CoreTests
         Return CType(listener.LocalEndpoint, IPEndPoint).Port
     End Function
 
-    Private Shared Function WaitFor(cond As Func(Of Boolean), ms As Integer) As Boolean
+    Friend Shared Function WaitFor(cond As Func(Of Boolean), ms As Integer) As Boolean
         Dim sw = Stopwatch.StartNew()
         While Not cond()
             If sw.ElapsedMilliseconds > ms Then Return False
