@@ -211,7 +211,6 @@ Public Class Frm_Output_MIO14
             Dim n As Integer = k
             AddGroup(IIf(InitValue(1) = 0, "输出口", "Output ") & n)
             AddButton(IIf(InitValue(1) = 0, "自定义", "User Custom"), Sub()
-                                                                     Output_Addr_PY = 7277
                                                                      Realay_define_Num_Out = n
                                                                      ShowDialogOf(New Frm_Out_Delay_User_MIO14)
                                                                  End Sub)
