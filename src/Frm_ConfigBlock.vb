@@ -10,7 +10,7 @@
 Public Class Frm_ConfigBlock
     Inherits System.Windows.Forms.Form
 
-    Private Const CellWidth As Integer = 330
+    Private Const CellWidth As Integer = 350
     Private Const RowHeight As Integer = 26
 
     Protected UseMIO14 As Boolean
@@ -116,8 +116,8 @@ Public Class Frm_ConfigBlock
                 If [Enum].IsDefined(names, offset) Then text &= [Enum].GetName(names, offset)
             End If
             Dim x As Integer = 8 + Column * CellWidth
-            Group.Controls.Add(New Label With {.Text = text, .Location = New Point(x, GroupY + 3), .Size = New Size(CellWidth - 100, 20), .AutoEllipsis = True})
-            Dim box As New NumericUpDown With {.Minimum = 0, .Maximum = 65535, .Location = New Point(x + CellWidth - 98, GroupY), .Width = 80}
+            Group.Controls.Add(New Label With {.Text = text, .Location = New Point(x, GroupY + 3), .Size = New Size(CellWidth - 90, 20), .AutoEllipsis = True})
+            Dim box As New NumericUpDown With {.Minimum = 0, .Maximum = 65535, .Location = New Point(x + CellWidth - 88, GroupY), .Width = 72}
             Group.Controls.Add(box)
             WordBoxes.Add(New KeyValuePair(Of Integer, NumericUpDown)(i, box))
             Column += 1

@@ -27,10 +27,10 @@ Public Class Print_label
     End Sub
 
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintButton.Click
-        Using dialog As New PrintDialog With {.Document = Document}
-            If dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
-        End Using
         Try
+            Using dialog As New PrintDialog With {.Document = Document}
+                If dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+            End Using
             Document.Print()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -207,8 +207,8 @@ Namespace AxTeeChart
     End Class
 
     ''' <summary>
-    ''' The chart control. Tools(1) is drawn at the top of the left axis and Tools(2) at the right
-    ''' end of the bottom axis.
+    ''' The chart control. Tools(1) is drawn above the left axis (right of where Frm_curve puts its
+    ''' unit button) and Tools(2) at the right end of the bottom axis.
     ''' </summary>
     Public Class AxTChart
         Inherits Control
@@ -288,7 +288,7 @@ Namespace AxTeeChart
                 g.DrawString(Format(xv, Axis.Bottom.Labels.ValueFormat), Font, Brushes.Black, XToScreen(xv) - 10, plot.Bottom + 4)
                 g.DrawString(Format(yv, "0"), Font, Brushes.Black, 4, YToScreen(yv) - 7)
             Next
-            If ToolList.Count > 1 Then g.DrawString(Tools(1).asAnnotation.Text, Font, Brushes.Blue, plot.Left, plot.Top - 16)
+            If ToolList.Count > 1 Then g.DrawString(Tools(1).asAnnotation.Text, Font, Brushes.Blue, plot.Left + 32, plot.Top - 18)
             If ToolList.Count > 2 Then g.DrawString(Tools(2).asAnnotation.Text, Font, Brushes.Blue, plot.Right + 4, plot.Bottom - 16)
             If ClipPoints Then g.SetClip(plot)
             Dim pts As New List(Of Point)
