@@ -150,15 +150,15 @@ Partial Class Frm_Engine_Safety
         'EditConfig_1
         '
         Me.EditConfig_1.CName = "停机值"
-        Me.EditConfig_1.CNTScale = CType(1, Long)
-        Me.EditConfig_1.CNumIncrement = 1.0R
+        Me.EditConfig_1.CNTScale = CType(10, Long)
+        Me.EditConfig_1.CNumIncrement = 0.1R
         Me.EditConfig_1.CNumMax = 200.0R
         Me.EditConfig_1.CNumMin = 0.0R
-        Me.EditConfig_1.CNumPoint = 0.0R
+        Me.EditConfig_1.CNumPoint = 1.0R
         Me.EditConfig_1.CNumRightMove = CType(0, Long)
-        Me.EditConfig_1.CRange = "(0-200)%"
+        Me.EditConfig_1.CRange = "(0-200.0)%"
         Me.EditConfig_1.CRangeRightMove = CType(0, Long)
-        Me.EditConfig_1.CTrackMax = 200.0R
+        Me.EditConfig_1.CTrackMax = 2000.0R
         Me.EditConfig_1.CTrackMin = 0.0R
         Me.EditConfig_1.CUnit = "%"
         Me.EditConfig_1.CValue = CType(1, Long)

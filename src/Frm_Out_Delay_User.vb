@@ -112,8 +112,10 @@ Public Class Frm_Out_Delay_User
             EditConfig_3.CValue = Define.IndataConfig_SYDETIX(Output_Addr + 6)
             EditConfig_1.CValue = Define.IndataConfig_SYDETIX(Output_Addr + 8)
             EditConfig_4.CValue = Define.IndataConfig_SYDETIX(Output_Addr + 9)
-            ' Bit n of this word enables engine state n, for n from 1 to 15. Bit 0 is not read.
+            ' Bit n of this word enables engine state n, for n from 1 to 15. Bit 0 is the
+            ' valid-range switch (CheckBox16).
             data = Define.IndataConfig_SYDETIX(Output_Addr + 4)
+            Me.CheckBox16.Checked = CBool(data Mod 2)
             '--------- 读取开关量或继电器输出设置
             Me.CheckBox1.Checked = CBool((data >> 1) Mod 2)
             Me.CheckBox2.Checked = CBool((data >> 2) Mod 2)
@@ -143,8 +145,8 @@ Public Class Frm_Out_Delay_User
     Sub WriteValue()
         Dim CN As String = ""
         Dim US As String = ""
-        ' data starts at 0, and bit 0 is always written clear, so the mask is rebuilt entirely
-        ' from CheckBox1 to CheckBox15.
+        ' data starts at 0, so the mask is rebuilt entirely from CheckBox16 (bit 0) and
+        ' CheckBox1 to CheckBox15.
         Dim data As UInt16
         Try
 
@@ -154,7 +156,7 @@ Public Class Frm_Out_Delay_User
             Define.IndataConfig_SYDETIX(Output_Addr + 8) = EditConfig_1.CValue
             Define.IndataConfig_SYDETIX(Output_Addr + 9) = EditConfig_4.CValue
 
-            data = Common.BitSet(False, data, 0)
+            data = Common.BitSet(Me.CheckBox16.Checked, data, 0)
             data = Common.BitSet(Me.CheckBox1.Checked, data, 1)
             data = Common.BitSet(Me.CheckBox2.Checked, data, 2)
             data = Common.BitSet(Me.CheckBox3.Checked, data, 3)

@@ -39,10 +39,10 @@ Public Class Frm_Out_Delay_User_MIO14
             Me.Text = "自定义输出口设置"
             If Define.Realay_define_Num_Out < 20 Then
                 Output_Addr1 = Define.Realay_define_Num_Out - 1
-                ' Each output owns a block of 10 config words starting at 872, numbered from 1.
-                ' Output 3 gives Output_Addr1 = 2 and a block at 892, with fields at offsets 4 to
-                ' 9. Addresses are set only for output numbers below 20.
-                Output_Addr = 872 + Output_Addr1 * 10
+                ' Each MIO14 output owns a block of 10 config words starting at 7277, numbered from
+                ' 1. Output 3 gives Output_Addr1 = 2 and a block at 7297, with fields at offsets 4
+                ' to 9. Addresses are set only for output numbers below 20.
+                Output_Addr = 7277 + Output_Addr1 * 10
                 GroupBox3.Text = "自定义输出口" & Define.Realay_define_Num_Out
                 Label2.Text = "齿轮箱状态"
                 EditConfig_2.CName = "转速范围上限"
@@ -75,7 +75,7 @@ Public Class Frm_Out_Delay_User_MIO14
 
             If Define.Realay_define_Num_Out < 20 Then
                 Output_Addr1 = Define.Realay_define_Num_Out - 1
-                Output_Addr = 872 + Output_Addr1 * 10
+                Output_Addr = 7277 + Output_Addr1 * 10
                 GroupBox3.Text = "User Configured Outputs " & Define.Realay_define_Num_Out
                 Label2.Text = "Gear Box Status"
                 EditConfig_2.CName = "Speed Upper Limit"

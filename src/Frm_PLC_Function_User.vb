@@ -97,10 +97,12 @@ Public Class Frm_PLC_Function_User
             Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 8 + 1) * 256
 
             ' Offset 4 holds the engine-state mask. Bits 1 to 15 match CheckBox1 to CheckBox15,
-            ' and bit 0 has no box.
+            ' and bit 0 is the valid-range switch CheckBox16. It is loaded first, because
+            ' clearing it unchecks every state box.
             Dim ActionWord As UShort = Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 4) + _
             Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 4 + 1) * 256
 
+            Me.CheckBox16.Checked = ActionWord Mod 2
             ' Example: ActionWord = &H0402 checks only CheckBox1 (bit 1) and CheckBox10 (bit 10).
             Me.CheckBox1.Checked = (ActionWord >> 1) Mod 2
             Me.CheckBox2.Checked = (ActionWord >> 2) Mod 2
@@ -145,8 +147,7 @@ Public Class Frm_PLC_Function_User
             Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 8 + 1) = Me.EditConfig_3.CValue >> 8
 
 
-            ' Bit 0 is always written as 0, whatever was stored before.
-            F_Value = Common.BitSet(False, F_Value, 0)
+            F_Value = Common.BitSet(Me.CheckBox16.Checked, F_Value, 0)
             F_Value = Common.BitSet(Me.CheckBox1.Checked, F_Value, 1)
             F_Value = Common.BitSet(Me.CheckBox2.Checked, F_Value, 2)
             F_Value = Common.BitSet(Me.CheckBox3.Checked, F_Value, 3)

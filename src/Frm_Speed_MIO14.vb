@@ -25,8 +25,6 @@ Public Class Frm_Speed_MIO14
         ReadValue()
         ComboBox6.SelectedIndex = 1
         ComboBox7.SelectedIndex = 2
-        ComboBox1.SelectedIndex = 0
-        ComboBox2.SelectedIndex = 0
     End Sub
     ''' <summary>
     ''' InitValue(1) = 0 selects Chinese text; any other value selects English.
