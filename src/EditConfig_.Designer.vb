@@ -46,7 +46,6 @@ Partial Class EditConfig_
         Me.NumValue.Name = "NumValue"
         Me.NumValue.Size = New System.Drawing.Size(70, 21)
         Me.NumValue.TabIndex = 1
-        Me.NumValue.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LblUnit
         '

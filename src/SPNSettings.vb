@@ -22,8 +22,14 @@ Public Class SPNSettings
         End Set
     End Property
 
+    ''' <summary>
+    ''' The SPN number; digits still being typed count too (the box itself takes them only when
+    ''' it loses the focus).
+    ''' </summary>
     Public Property SPN() As UInteger
         Get
+            Dim Typed As Decimal
+            If Decimal.TryParse(NumSPN.Text, Typed) AndAlso Typed >= 0 AndAlso Typed <= NumSPN.Maximum Then Return CUInt(Typed)
             Return CUInt(NumSPN.Value)
         End Get
         Set(ByVal value As UInteger)

@@ -1,0 +1,226 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' The pages and dialogs built on EditConfig_, SPNSettings and UC_PLC_Function, through their
+''' own Load, ReadValue and WriteValue.
+''' </summary>
+Public Class ControlsTests
+
+    ''' <summary>
+    ''' Fresh tables as the program sizes them at start, names empty, Chinese texts.
+    ''' </summary>
+    Private Shared Sub NewTables()
+        ReDim Define.IndataConfig_SYDETIX(Define.HMC9000_PYMAX)
+        For i = 0 To Define.Config_string_define_CN.Length - 1
+            Define.Config_string_define_CN(i) = ""
+            Define.Config_string_define_US(i) = ""
+        Next
+        Array.Clear(Mod_PLCReadWrite.PLC_Function_Data, 0, Mod_PLCReadWrite.PLC_Function_Data.Length)
+        Define.InitValue(1) = "0"
+        Define.ReadWriteFlag = 0
+    End Sub
+
+    ''' <summary>
+    ''' Runs act, which opens a modal dialog of type T, reads the dialog with look once it shows
+    ''' and closes it (as Cancel does). Returns Nothing when no dialog opened.
+    ''' </summary>
+    Private Shared Function ReadDialog(Of T As Form, R)(act As System.Action, look As Func(Of T, R)) As R
+        Dim seen As R
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     Dim fr = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                     If fr Is Nothing Then Exit Sub
+                                     tmr.Stop()
+                                     seen = look(fr)
+                                     fr.Close()
+                                 End Sub
+            tmr.Start()
+            act()
+        End Using
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Types text into a numeric box as a keyboard does, without leaving the box.
+    ''' </summary>
+    Private Shared Sub TypeInto(box As NumericUpDown, text As String)
+        box.Controls.OfType(Of TextBox)().First().Text = text
+    End Sub
+
+    <Fact>
+    Public Sub EngineRowsShowStoredWordsAndKeyAndTrackEditsLandOnClose()
+        NewTables()
+        Define.IndataConfig_SYDETIX(16) = 120
+        Define.IndataConfig_SYDETIX(17) = 3
+        Define.IndataConfig_SYDETIX(20) = 300
+        ' Droop speed outside the designer's 1-100: shown at the edge, kept as stored.
+        Define.IndataConfig_SYDETIX(45) = 500
+        Dim fr As New Frm_Engine
+        fr.Show()
+        Assert.Equal(120D, fr.EditConfig_1.NumValue.Value)
+        Assert.Equal(120, fr.EditConfig_1.TrackBar1.Value)
+        Assert.Equal(100D, fr.EditConfig_8.NumValue.Value)
+        Assert.Equal(300D, fr.EditConfig_3.NumValue.Value)
+
+        TypeInto(fr.EditConfig_3.NumValue, "250")
+        Assert.Equal(250L, fr.EditConfig_3.CValue)
+        Assert.Equal(250, fr.EditConfig_3.TrackBar1.Value)
+        fr.EditConfig_2.TrackBar1.Value = 150
+        Assert.Equal(150D, fr.EditConfig_2.NumValue.Value)
+        fr.Close()
+
+        Assert.Equal(250US, Define.IndataConfig_SYDETIX(20))
+        Assert.Equal(150US, Define.IndataConfig_SYDETIX(19))
+        Assert.Equal(500US, Define.IndataConfig_SYDETIX(45))
+        Assert.Equal(120US, Define.IndataConfig_SYDETIX(16))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11.14: the overspeed threshold is in 0.1 %, so the stored default 1130 reads 113.0 %
+    ''' and a typed 115.5 stores 1155.
+    ''' </summary>
+    <Fact>
+    Public Sub SafetyOverspeedThresholdIsInTenthsOfAPercent()
+        NewTables()
+        Define.IndataConfig_SYDETIX(91) = 1130
+        Dim fr As New Frm_Engine_Safety
+        fr.Show()
+        Assert.Equal(113D, fr.EditConfig_1.NumValue.Value)
+        TypeInto(fr.EditConfig_1.NumValue, "115.5")
+        fr.Close()
+        Assert.Equal(1155US, Define.IndataConfig_SYDETIX(91))
+    End Sub
+
+    <Fact>
+    Public Sub SpnPageRoundTripsWideNumbersAndBothNames()
+        NewTables()
+        Define.SPN_Frm_Num = 1
+        ' Entry 10 (page 1, first box): low word 7001, high word 7002, names 213.
+        Define.IndataConfig_SYDETIX(7001) = 61440
+        Define.IndataConfig_SYDETIX(7002) = 7
+        Define.Config_string_define_CN(213) = "机油压力"
+        Define.Config_string_define_US(213) = "Oil Press"
+        Dim fr As New Frm_SPN
+        fr.Show()
+        Assert.Equal(520192UI, fr.SpnSettings1.SPN)
+        Assert.Equal("机油压力", fr.SpnSettings1.CN)
+        Assert.Equal("Oil Press", fr.SpnSettings1.EN)
+
+        TypeInto(fr.SpnSettings2.NumSPN, "70000")
+        fr.SpnSettings2.CN = "燃油 温度"
+        fr.SpnSettings2.EN = " Fuel Temp "
+        fr.Close()
+        ' Entry 11: 70000 = 1 * 65536 + 4464.
+        Assert.Equal(4464US, Define.IndataConfig_SYDETIX(7005))
+        Assert.Equal(1US, Define.IndataConfig_SYDETIX(7006))
+        Assert.Equal("燃油温度", Define.Config_string_define_CN(214))
+        Assert.Equal("Fuel Temp", Define.Config_string_define_US(214))
+        Assert.Equal(7US, Define.IndataConfig_SYDETIX(7002))
+        Define.SPN_Frm_Num = 0
+    End Sub
+
+    ''' <summary>
+    ''' Choosing "user-defined" for function 3 opens its own custom settings (delay in bytes 18-19
+    ''' of record 3); loading a stored "user-defined" opens nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub PlcFunctionRowOpensCustomSettingsOfItsFunction()
+        NewTables()
+        Mod_PLCReadWrite.PLC_Function_Data(2 * 22 + 0) = 1
+        Mod_PLCReadWrite.PLC_Function_Data(2 * 22 + 18) = 35
+        Dim fr As New Frm_PLC_Function
+        Dim opened = ReadDialog(Of Frm_PLC_Function_User, String)(Sub() fr.Show(), Function(d) d.Text)
+        Assert.Null(opened)
+        Assert.Equal(1, fr.UC_PLC_Function3.ComboBox1.SelectedIndex)
+
+        fr.UC_PLC_Function3.ComboBox1.SelectedIndex = 0
+        Dim delay = ReadDialog(Of Frm_PLC_Function_User, Long)(Sub() fr.UC_PLC_Function3.ComboBox1.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
+        Assert.Equal(3, CInt(Define.Realay_define_Num_In))
+        Assert.Equal(35L, delay)
+        fr.Close()
+        Mod_PLCReadWrite.Display_Over = False
+    End Sub
+
+    ''' <summary>
+    ''' Choosing "user-defined" for an output opens the custom settings of that output, each time
+    ''' with its own record.
+    ''' </summary>
+    <Fact>
+    Public Sub OutputPageOpensEachOutputsOwnCustomSettings()
+        NewTables()
+        Define.Output_Frm_Num = 1
+        Define.IndataConfig_SYDETIX(872 + 8) = 10
+        Define.IndataConfig_SYDETIX(882 + 8) = 20
+        Dim fr As New Frm_Output
+        fr.Show()
+        fr.RadioButton1.Checked = True
+        fr.RadioButton3.Checked = True
+        Dim first = ReadDialog(Of Frm_Out_Delay_User, Long)(Sub() fr.ComboBox2.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
+        Dim second = ReadDialog(Of Frm_Out_Delay_User, Long)(Sub() fr.ComboBox4.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
+        fr.Close()
+        Assert.Equal(10L, first)
+        Assert.Equal(20L, second)
+        Define.Output_Frm_Num = 0
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11.8: the MIO14 output dialog edits MIO14 output records (7277 + 10k), not the
+    ''' controller's (872 + 10k).
+    ''' </summary>
+    <Fact>
+    Public Sub Mio14OutputDialogEditsMio14OutputRecords()
+        NewTables()
+        Define.Realay_define_Num_Out = 2
+        Define.IndataConfig_SYDETIX(7287 + 8) = 15
+        Define.IndataConfig_SYDETIX(882 + 8) = 99
+        Dim fr As New Frm_Out_Delay_User_MIO14
+        fr.Show()
+        Assert.Equal(15L, fr.EditConfig_1.CValue)
+        fr.EditConfig_1.TrackBar1.Value = 30
+        fr.Button1.PerformClick()
+        Assert.Equal(30US, Define.IndataConfig_SYDETIX(7287 + 8))
+        Assert.Equal(99US, Define.IndataConfig_SYDETIX(882 + 8))
+        Define.Realay_define_Num_Out = 1
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11.11: opening and closing the MIO14 speed page keeps the stored alarm types.
+    ''' </summary>
+    <Fact>
+    Public Sub Mio14SpeedPageKeepsStoredAlarmTypes()
+        NewTables()
+        Define.IndataConfig_SYDETIX(7331) = 1
+        Define.IndataConfig_SYDETIX(7337) = 1
+        Dim fr As New Frm_Speed_MIO14
+        fr.Show()
+        fr.Close()
+        Assert.Equal(1US, Define.IndataConfig_SYDETIX(7331))
+        Assert.Equal(1US, Define.IndataConfig_SYDETIX(7337))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11.12: the valid-range bit 0 shown by CheckBox16 survives OK in the output and the
+    ''' PLC function dialogs, as in their sister dialogs.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomDialogsKeepTheValidRangeBit()
+        NewTables()
+        Define.Realay_define_Num_Out = 1
+        Define.IndataConfig_SYDETIX(872 + 4) = 5
+        Dim fo As New Frm_Out_Delay_User
+        fo.Show()
+        Assert.True(fo.CheckBox16.Checked)
+        fo.Button1.PerformClick()
+        Assert.Equal(5US, Define.IndataConfig_SYDETIX(872 + 4))
+
+        Define.Realay_define_Num_In = 2
+        Mod_PLCReadWrite.PLC_Function_Data(22 + 4) = 5
+        Dim fp As New Frm_PLC_Function_User
+        fp.Show()
+        Assert.True(fp.CheckBox16.Checked)
+        Assert.True(fp.CheckBox2.Checked)
+        fp.Button1.PerformClick()
+        Assert.Equal(5, CInt(Mod_PLCReadWrite.PLC_Function_Data(22 + 4)))
+        Define.Realay_define_Num_In = 1
+    End Sub
+End Class
