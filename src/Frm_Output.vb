@@ -286,10 +286,11 @@ Public Class Frm_Output
 
         End Select
 
-        ' Item 1 is the user-named entry. The Visible check stops a second dialog while one is
-        ' open.
-        If myCombox.SelectedIndex = 1 And Frm_Out_Delay_User.Visible = False Then
-            Frm_Out_Delay_User.ShowDialog()
+        ' Item 1 is the user-named entry. A new dialog each time, since a form loads only once.
+        If myCombox.SelectedIndex = 1 Then
+            Using fr As New Frm_Out_Delay_User
+                fr.ShowDialog()
+            End Using
             If Define.InitValue(Define.info_Language) = Define.SELECT_LANGUAGE.CN Then
                 ' After the dialog, item 1 is rebuilt from the name it stored. The slot is
                 ' StrAddr_Output + Realay_define_Num_Out - 1.
