@@ -33,7 +33,6 @@ Partial Class EditConfig_
         '
         'LblName
         '
-        Me.LblName.AutoEllipsis = True
         Me.LblName.Location = New System.Drawing.Point(3, 6)
         Me.LblName.Name = "LblName"
         Me.LblName.Size = New System.Drawing.Size(77, 18)

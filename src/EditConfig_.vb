@@ -35,6 +35,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As String)
             LblName.Text = value
+            PlaceNum()
         End Set
     End Property
 
@@ -170,7 +171,7 @@ Public Class EditConfig_
 
     ''' <summary>
     ''' Pixels the numeric box and its unit move right (left if negative), so a page can line up
-    ''' rows with names of different lengths. The track bar keeps its right end.
+    ''' rows with names of different lengths.
     ''' </summary>
     Public Property CNumRightMove() As Long
         Get
@@ -178,11 +179,7 @@ Public Class EditConfig_
         End Get
         Set(ByVal value As Long)
             _CNumRightMove = value
-            Dim TrackRight As Integer = TrackBar1.Right
-            NumValue.Left = NumLeft + CInt(value)
-            LblName.Width = Math.Max(0, NumValue.Left - LblName.Left)
-            LblUnit.Left = NumValue.Right + 2
-            TrackBar1.SetBounds(LblUnit.Right, TrackBar1.Top, Math.Max(0, TrackRight - LblUnit.Right), TrackBar1.Height)
+            PlaceNum()
         End Set
     End Property
 
@@ -200,6 +197,23 @@ Public Class EditConfig_
             _CRangeRightMove = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Puts the numeric box at its place after CNumRightMove, or right after the name where the
+    ''' name is longer (an English one), with the unit behind it. The track bar keeps its right end.
+    ''' </summary>
+    Private Sub PlaceNum()
+        Dim TrackRight As Integer = TrackBar1.Right
+        LblName.Width = TextRenderer.MeasureText(LblName.Text, LblName.Font).Width
+        NumValue.Left = Math.Max(NumLeft + CInt(_CNumRightMove), LblName.Right)
+        LblUnit.Left = NumValue.Right + 2
+        TrackBar1.SetBounds(LblUnit.Right, TrackBar1.Top, Math.Max(0, TrackRight - LblUnit.Right), TrackBar1.Height)
+    End Sub
+
+    Protected Overrides Sub OnFontChanged(ByVal e As System.EventArgs)
+        MyBase.OnFontChanged(e)
+        PlaceNum()
+    End Sub
 
     ''' <summary>
     ''' Shows CValue in both boxes, each held to its own range.
