@@ -57,7 +57,7 @@ End Class
 Public Class Frm_DefXY
     Inherits Frm_ConfigBlock
     Protected Overrides Sub SetRange()
-        AddWords(7341, 200, GetType(CustomXY), 7341)
+        AddWords(7341, 200)
     End Sub
 End Class
 
