@@ -286,7 +286,7 @@ Namespace AxTeeChart
                 Dim xv = Axis.Bottom.Minimum + Axis.Bottom.Span * k / 4
                 Dim yv = Axis.Left.Minimum + Axis.Left.Span * k / 4
                 g.DrawString(Format(xv, Axis.Bottom.Labels.ValueFormat), Font, Brushes.Black, XToScreen(xv) - 10, plot.Bottom + 4)
-                g.DrawString(Format(yv, "0"), Font, Brushes.Black, 4, YToScreen(yv) - 7)
+                g.DrawString(Format(yv, s.ValueFormat), Font, Brushes.Black, 4, YToScreen(yv) - 7)
             Next
             If ToolList.Count > 1 Then g.DrawString(Tools(1).asAnnotation.Text, Font, Brushes.Blue, plot.Left + 32, plot.Top - 18)
             If ToolList.Count > 2 Then g.DrawString(Tools(2).asAnnotation.Text, Font, Brushes.Blue, plot.Right + 4, plot.Bottom - 16)
