@@ -122,9 +122,9 @@ Module Common
 
 
     ''' <summary>
-    ''' Returns False only when OpenCom or ReadPLCData fails. Only the first block decides whether
-    ''' the rest is read; a later failed block leaves the progress bar unchanged and the reads
-    ''' continue.
+    ''' Returns False when OpenCom, the first block (or the MIO14 block) or ReadPLCData fails. Only
+    ''' the first block decides whether the rest is read; a later failed block leaves the progress
+    ''' bar unchanged and the reads continue.
     ''' </summary>
     Public Function ReadModConfig() As Boolean
         Dim ReadOK As Boolean = False
@@ -133,6 +133,7 @@ Module Common
         ' ReadWriteData). Reordering or resizing a read means updating those offsets.
         If InitValue(0) = "SYDETIXA" Or InitValue(0) = "SYDETIXS" Then
             If ReadWriteData(ModAddr, 3, 5000, 12) Then
+                ReadOK = True
                 FrmMain.ToolStripProgressBar1.Value = 5
                 If ReadWriteData(ModAddr, 3, 5200, 106) Then FrmMain.ToolStripProgressBar1.Value = 10
                 If ReadWriteData(ModAddr, 3, 5700, 91) Then FrmMain.ToolStripProgressBar1.Value = 15
@@ -172,10 +173,11 @@ Module Common
             End If
         ElseIf InitValue(0) = "MIO14" Then
             If ReadWriteData(ModAddr, 3, 12288, 134) Then
+                ReadOK = True
                 If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 50
             End If
         End If
-        Return True
+        Return ReadOK
     End Function
 
     ' 功能：读写数据
