@@ -31,9 +31,9 @@ Public Class Frm_RPU560
 
     Private Sub ReadValue()
         Try
-            EditConfig_1.CValue = Define.IndataConfig_SYDETIX(118)
+            EditConfig_1.CValue = Define.IndataConfig_MIO14(MIO14_Config.RPU560设备地址)
             ' If this index throws, the address set above stays loaded.
-            ComboBox1.SelectedIndex = Define.IndataConfig_SYDETIX(122)
+            ComboBox1.SelectedIndex = Define.IndataConfig_MIO14(MIO14_Config.CAN通信波特率)
         Catch ex As Exception
             Dim StrTitle As String = Me.Text
             MsgBox(StrTitle + "   " + Common.Info(ParaSet.info_Text.读取配置数据错误))
@@ -43,8 +43,8 @@ Public Class Frm_RPU560
     Private Sub WriteValue()
         Try
             ' Must use the same slots as ReadValue.
-            Define.IndataConfig_SYDETIX(118) = EditConfig_1.CValue
-            Define.IndataConfig_SYDETIX(122) = ComboBox1.SelectedIndex
+            Define.IndataConfig_MIO14(MIO14_Config.RPU560设备地址) = EditConfig_1.CValue
+            Define.IndataConfig_MIO14(MIO14_Config.CAN通信波特率) = ComboBox1.SelectedIndex
 
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -115,9 +115,13 @@ Module HMC9000MainF
             MsgBox(Info(ParaSet.info_Text.读取数据失败), vbCritical)
             Exit Function
         End If
-        ' Only ModConfig_SYDETIX is filled here. The caller decides whether IndataConfig_SYDETIX
-        ' follows.
-        Define.InData.CopyTo(Define.ModConfig_SYDETIX, 0)
+        ' Only the module copy (ModConfig_MIO14 for an MIO14, else ModConfig_SYDETIX) is filled
+        ' here. The caller decides whether the edited table follows.
+        If Define.InitValue(0) = "MIO14" Then
+            Array.Copy(Define.InData, Define.ModConfig_MIO14, Define.TypeMIO14configNum)
+        Else
+            Define.InData.CopyTo(Define.ModConfig_SYDETIX, 0)
+        End If
         Config_To_String(True)
         ReadConfig = True
     End Function
@@ -164,21 +168,21 @@ Module HMC9000MainF
         End If
         If Define.IndataConfig_SYDETIX(132) = 1 Then
             For j = 82 To 89
-                If Define.IndataConfig_SYDETIX((4654 + 45 * (j - 82)) + 0) > 0 Then
+                If Define.IndataConfig_SYDETIX((5014 + 45 * (j - 82)) + 0) > 0 Then
                     Define.Config_string_addr(j) = 1
                 End If
             Next
         End If
         If Define.IndataConfig_SYDETIX(133) = 1 Then
             For j = 90 To 97
-                If Define.IndataConfig_SYDETIX((4654 + 45 * (j - 90)) + 0) > 0 Then
+                If Define.IndataConfig_SYDETIX((5374 + 45 * (j - 90)) + 0) > 0 Then
                     Define.Config_string_addr(j) = 1
                 End If
             Next
         End If
         If Define.IndataConfig_SYDETIX(134) = 1 Then
             For j = 98 To 105
-                If Define.IndataConfig_SYDETIX((4654 + 45 * (j - 98)) + 0) > 0 Then
+                If Define.IndataConfig_SYDETIX((5734 + 45 * (j - 98)) + 0) > 0 Then
                     Define.Config_string_addr(j) = 1
                 End If
             Next
@@ -192,7 +196,7 @@ Module HMC9000MainF
         End If
         If Define.IndataConfig_SYDETIX(136) = 1 Then
             For j = 130 To 153
-                If Define.IndataConfig_SYDETIX((1912 + 45 * (j - 130)) + 0) > 0 Then
+                If Define.IndataConfig_SYDETIX((2947 + 45 * (j - 130)) + 0) > 0 Then
                     Define.Config_string_addr(j) = 1
                 End If
             Next
@@ -1035,7 +1039,11 @@ Module HMC9000MainF
                             FrmMain.ToolStripProgressBar1.Value = 0
                             ' After a read, IndataConfig_SYDETIX equals ModConfig_SYDETIX, so an
                             ' immediate write finds no changed word below index 8116.
-                            Define.InData.CopyTo(Define.IndataConfig_SYDETIX, 0)
+                            If Define.InitValue(0) = "MIO14" Then
+                                Define.ModConfig_MIO14.CopyTo(Define.IndataConfig_MIO14, 0)
+                            Else
+                                Define.InData.CopyTo(Define.IndataConfig_SYDETIX, 0)
+                            End If
                             Define.ReadWriteFlag = 1
                             FrmMain.fr.Enabled = False
                             FrmMain.fr.Enabled = True
@@ -1116,6 +1124,8 @@ Module HMC9000MainF
                         If Not ReadModConfig() Then
                             Define.WorkNum = 0
 
+                        ElseIf Define.InitValue(0) = "MIO14" Then
+                            Array.Copy(Define.InData, Define.ModConfig_MIO14, Define.TypeMIO14configNum)
                         Else : Define.InData.CopyTo(Define.ModConfig_SYDETIX, 0)
                         End If
 
