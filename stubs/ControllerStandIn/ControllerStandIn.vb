@@ -3,7 +3,7 @@
 ' its first image from a data file (stubs/controller.dat) and answers Modbus TCP on 127.0.0.1 and
 ' Modbus RTU on a serial device, as the program's Common.ReadWriteData builds and parses the frames.
 ' Usage: mono ControllerStandIn.exe [--model 9100|9120|570] [--tcp PORT] [--serial PATH] [--data FILE]
-'   --tcp 0 takes a free port; the port used is printed as "tcp 127.0.0.1:PORT".
+'   --tcp 0 takes a free port (printed as "tcp 127.0.0.1:PORT"); --tcp -1 serves no TCP.
 Imports System.IO
 Imports System.Linq
 Imports System.Net
