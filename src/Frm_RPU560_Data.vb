@@ -52,9 +52,9 @@ Public Class Frm_RPU560_Data
                     Label13.Text = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
                 End If
                 '硬件版本
-                Label14.Text = "V " & Format(RealTimeData(6) / 10, "0.0")
+                Label14.Text = "V " & Format(RealTimeData(7) / 10, "0.0")
                 '软件版本
-                Label15.Text = "V " & Format(RealTimeData(7) / 10, "0.0")
+                Label15.Text = "V " & Format(RealTimeData(6) / 10, "0.0")
                 '发布日期
                 Label16.Text = "20" & Format(RealTimeData(8), "00") & "-" & Format(RealTimeData(9), "00") & "-" & Format(RealTimeData(10), "00")
             End If
