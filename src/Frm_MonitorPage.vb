@@ -175,7 +175,7 @@ Public MustInherit Class Frm_MonitorPage
     ''' <summary>Adds the 16 bits of Word, named by BitEnum or else by Prefix and the bit number from 1.</summary>
     Private Sub AddBits(ByVal BitEnum As Type, ByVal Word As UShort, ByVal Prefix As String)
         For i = 0 To 15
-            AddRow(IIf(BitEnum Is Nothing, Prefix & (i + 1), [Enum].GetName(BitEnum, i)), IIf(BitDataN(Word, i), "1", "0"))
+            AddRow(If(BitEnum Is Nothing, Prefix & (i + 1), [Enum].GetName(BitEnum, i)), IIf(BitDataN(Word, i), "1", "0"))
         Next
     End Sub
 
