@@ -8,6 +8,7 @@ Public Class MonitorTests
     Implements IDisposable
 
     Private ReadOnly StandIn As Process
+    Private ReadOnly Saved() As Object
     ''' <summary>Answers OK to the message boxes the steps show, which would otherwise wait for a click.</summary>
     Private WithEvents Answerer As New Timer With {.Interval = 100}
 
@@ -22,6 +23,7 @@ Public Class MonitorTests
         Do
             Line = StandIn.StandardOutput.ReadLine()
         Loop Until Line.StartsWith("tcp ")
+        Saved = {InitValue(1), InitValue(2), ControlType, ComStyle, OperatePower}
         ' What Works and step 1 leave behind, on a TCP link.
         ReDim RealTimeData(299), BitData(208), RealTimeData_SPN(80), JZSJData(29), JZSJData1(9), RealTimeData_MIO14(133)
         ReDim ModConfig_SYDETIX(TotalConfigNum)
@@ -52,6 +54,12 @@ Public Class MonitorTests
         StandIn.WaitForExit()
         Tag_treeview = 0
         WorkNum = 0
+        ComCmd = New Cmd
+        InitValue(1) = Saved(0)
+        InitValue(2) = Saved(1)
+        ControlType = Saved(2)
+        ComStyle = Saved(3)
+        OperatePower = Saved(4)
     End Sub
 
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
