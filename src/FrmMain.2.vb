@@ -246,8 +246,8 @@ Partial Public Class FrmMain
             End With
             With TreeView1.Nodes(0).Nodes(9).Nodes
                 .Add("AIN23 Module")
-                .Add("DIN6 Module")
-                .Add("DOUT6 Module")
+                .Add("DIN16 Module")
+                .Add("DOUT16 Module")
                 .Add("AIN8 Module")
                 .Add("AIN16M01 Module")
                 .Add("MIO14")
@@ -512,5 +512,260 @@ Partial Public Class FrmMain
 
     End Sub
 
+
+    ''' <summary>
+    ''' Adds a node with its Chinese or English text, chosen by InitValue(1) as Info does, and its
+    ''' Addr_ItemSelect page tag.
+    ''' </summary>
+    Private Function TreeNodeAdd(ByVal Nodes As TreeNodeCollection, ByVal CN As String, ByVal EN As String, ByVal Tag As Integer) As TreeNode
+        TreeNodeAdd = Nodes.Add(IIf(InitValue(1) = 0, CN, EN))
+        TreeNodeAdd.Tag = Tag
+    End Function
+
+    ''' <summary>
+    ''' Builds the SYDETIXS tree with the same three roots as TreeLanguage_9100A. It keeps the
+    ''' extension modules and monitoring views the A tree removes, and holds the safety page.
+    ''' Group nodes carry the tag of their first child.
+    ''' </summary>
+    Public Sub TreeLanguage_9100S()
+        Dim Root, Grp, Node, M As TreeNode
+        TreeView1.BeginUpdate()
+        TreeView1.Nodes.Clear()
+        '==================================================================
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块配置", "Edit Config", Addr_ItemSelect.SYDETIXA_Config)
+        TreeNodeAdd(Root.Nodes, "模块设置", "Module", Addr_ItemSelect.SYDETIXA_Config)
+        TreeNodeAdd(Root.Nodes, "定时器设置", "Timers", Addr_ItemSelect.Timer_Config)
+        Grp = TreeNodeAdd(Root.Nodes, "发动机设置", "Engine", Addr_ItemSelect.Engine_Config)
+        TreeNodeAdd(Grp.Nodes, "发动机选项", "Engine Options", Addr_ItemSelect.Engine_Config)
+        TreeNodeAdd(Grp.Nodes, "ECU参数显示设置", "ECU Parameter Display", Addr_ItemSelect.ECUDis_config)
+        TreeNodeAdd(Grp.Nodes, "电源设置", "Power Settings", Addr_ItemSelect.Power_config)
+        TreeNodeAdd(Grp.Nodes, "转速设置", "Speed Settings", Addr_ItemSelect.Speed_config)
+        TreeNodeAdd(Grp.Nodes, "调速设置", "Adjust Setting", Addr_ItemSelect.Regulate_config)
+        TreeNodeAdd(Grp.Nodes, "安保设置", "Safety Settings", Addr_ItemSelect.Safety_config)
+        TreeNodeAdd(Grp.Nodes, "百叶窗/排气挡板设置", "Window/Exhaust Baffle", Addr_ItemSelect.LouverExAirBaffle_config)
+        TreeNodeAdd(Root.Nodes, "预润滑设置", "Prelubrication", Addr_ItemSelect.Prelube_Config)
+        ' Sensor pages step by &H100, ECU and difference/average sensors by 1.
+        Grp = TreeNodeAdd(Root.Nodes, "模拟传感器设置", "Sensor", Addr_ItemSelect.Sensor_Config)
+        For i = 1 To 10
+            TreeNodeAdd(Grp.Nodes, "自定义传感器" & i, "User Sensor" & i, Addr_ItemSelect.Sensor1_config + (i - 1) * &H100)
+        Next
+        TreeNodeAdd(Root.Nodes, "开关量输入口设置", "Digital Inputs", Addr_ItemSelect.DigitalInput_config)
+        TreeNodeAdd(Root.Nodes, "开关量输出口设置", "Digital Outputs", Addr_ItemSelect.DigitalOutput_config)
+        Grp = TreeNodeAdd(Root.Nodes, "ECU传感器设置", "ECU Sensor", Addr_ItemSelect.ECUSensor_Config)
+        For i = 1 To 20
+            TreeNodeAdd(Grp.Nodes, "ECU传感器设置" & i, "ECU Sensor" & i, Addr_ItemSelect.ECUSenMin_config + i - 1)
+        Next
+        Grp = TreeNodeAdd(Root.Nodes, "差值/平均值传感器", "Difference/Average", Addr_ItemSelect.DiffSensor_config)
+        For i = 1 To 4
+            TreeNodeAdd(Grp.Nodes, "差值传感器" & i, "Difference " & i, Addr_ItemSelect.DiffSensor1_config + i - 1)
+        Next
+        For i = 1 To 3
+            TreeNodeAdd(Grp.Nodes, "平均值传感器" & i, "Average " & i, Addr_ItemSelect.AverageSensor1_config + i - 1)
+        Next
+        ' Extension modules: each AIN23 and AIN8 module holds its enable page, then its sensors;
+        ' module 2's sensors start &H100 above module 1's.
+        Grp = TreeNodeAdd(Root.Nodes, "扩展模块", "Extension Module", Addr_ItemSelect.AIN23_config)
+        Node = TreeNodeAdd(Grp.Nodes, "AIN23(传感器扩展模块)", "AIN23 Module", Addr_ItemSelect.AIN23_config)
+        For i = 0 To 1
+            M = TreeNodeAdd(Node.Nodes, "模块" & (i + 1), "Module " & (i + 1), Addr_ItemSelect.AIN23_Config1_config + i)
+            TreeNodeAdd(M.Nodes, "AIN23-" & (i + 1) & "模块使能", "AIN23-" & (i + 1) & " Module Enable", Addr_ItemSelect.AIN23_Config1_config + i)
+            For j = 1 To 23
+                TreeNodeAdd(M.Nodes, "可编程传感器" & j, "Sensor " & j, Addr_ItemSelect.AIN23_Config3_config + i * &H100 + j - 1)
+            Next
+        Next
+        Node = TreeNodeAdd(Grp.Nodes, "DIN16(扩展输入模块)", "DIN16 Module", Addr_ItemSelect.DIN16_config)
+        TreeNodeAdd(Node.Nodes, "模块1", "Module 1", Addr_ItemSelect.DIN16_Config1_config)
+        TreeNodeAdd(Node.Nodes, "模块2", "Module 2", Addr_ItemSelect.DIN16_Config2_config)
+        Node = TreeNodeAdd(Grp.Nodes, "DOUT16(扩展输出模块)", "DOUT16 Module", Addr_ItemSelect.DOUT16_config)
+        TreeNodeAdd(Node.Nodes, "模块1", "Module 1", Addr_ItemSelect.DOUT16_Config1_config)
+        TreeNodeAdd(Node.Nodes, "模块2", "Module 2", Addr_ItemSelect.DOUT16_Config2_config)
+        Node = TreeNodeAdd(Grp.Nodes, "AIN8(传感器扩展模块)", "AIN8 Module", Addr_ItemSelect.AIN8_config)
+        For i = 0 To 1
+            M = TreeNodeAdd(Node.Nodes, "模块" & (i + 1), "Module " & (i + 1), Addr_ItemSelect.AIN8_Config1_config + i)
+            TreeNodeAdd(M.Nodes, "AIN8-" & (i + 1) & "模块使能", "AIN8-" & (i + 1) & " Module Enable", Addr_ItemSelect.AIN8_Config1_config + i)
+            For j = 1 To 8
+                TreeNodeAdd(M.Nodes, "可编程传感器" & j, "Sensor " & j, Addr_ItemSelect.AIN8_Config3_config + i * &H100 + j - 1)
+            Next
+        Next
+        Node = TreeNodeAdd(Grp.Nodes, "AIN16M01(传感器扩展模块)", "AIN16M01 Module", Addr_ItemSelect.AIN16M01_config)
+        TreeNodeAdd(Node.Nodes, "AIN16M01模块使能", "AIN16M01 Module Enable", Addr_ItemSelect.AIN16M01_Config1_config)
+        For j = 1 To 12
+            TreeNodeAdd(Node.Nodes, "可编程传感器" & j, "Sensor " & j, Addr_ItemSelect.AIN16M01_Config2_config + j - 1)
+        Next
+        TreeNodeAdd(Node.Nodes, "电流输出", "Current Output", Addr_ItemSelect.AIN16M01_Config14_config)
+        Node = TreeNodeAdd(Grp.Nodes, "MIO14(安保扩展模块)", "MIO14", Addr_ItemSelect.RPU_config)
+        TreeNodeAdd(Node.Nodes, "可编程传感器1", "Sensor 1", Addr_ItemSelect.RPU_Config1_config)
+        TreeNodeAdd(Node.Nodes, "可编程传感器2", "Sensor 2", Addr_ItemSelect.RPU_Config2_config)
+        TreeNodeAdd(Node.Nodes, "输入口1-6", "Input 1-6", Addr_ItemSelect.RPU_Config3_config)
+        TreeNodeAdd(Node.Nodes, "输出口1-5", "Output 1-5", Addr_ItemSelect.RPU_Config4_config)
+        TreeNodeAdd(Node.Nodes, "转速设置", "Speed Setting", Addr_ItemSelect.RPU_Config5_config)
+        TreeNodeAdd(Grp.Nodes, "RPU560字符串", "RPU560", Addr_ItemSelect.MIO14_config)
+        Grp = TreeNodeAdd(Root.Nodes, "自定义SPN码", "SPN", Addr_ItemSelect.SPNCode_config)
+        For i = 0 To 3
+            TreeNodeAdd(Grp.Nodes, "SPN" & Format(i * 10 + 1, "00") & "-" & (i * 10 + 10), "SPN" & Format(i * 10 + 1, "00") & "-" & (i * 10 + 10), Addr_ItemSelect.SPN01_10_config + i)
+        Next
+        TreeNodeAdd(Root.Nodes, "自定义协议", "Custom Protocol", Addr_ItemSelect.Custom_config)
+        Grp = TreeNodeAdd(Root.Nodes, "界面设置", "Interface", Addr_ItemSelect.Interface_config)
+        Node = TreeNodeAdd(Grp.Nodes, "界面自定义", "Custom Interface", Addr_ItemSelect.CustomInterface_config)
+        For i = 1 To 5
+            TreeNodeAdd(Node.Nodes, "界面" & i, "Interface " & i, Addr_ItemSelect.Interface1_config + i - 1)
+        Next
+        TreeNodeAdd(Grp.Nodes, "备车界面自定义", "Preparation Interface", Addr_ItemSelect.PreInterface_config)
+        TreeNodeAdd(Grp.Nodes, "状态界面自定义", "Status Custom Interface", Addr_ItemSelect.CustomStatusInterface_config)
+        TreeNodeAdd(Root.Nodes, "PLC", "PLC", Addr_ItemSelect.PLC_config)
+        '=================================================================================
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块监控", "Module Monitoring", Addr_ItemSelect.SYDETIXA_Status)
+        Grp = TreeNodeAdd(Root.Nodes, "SYDETIXS数据监控", "Data Display(SYDETIXS)", Addr_ItemSelect.SYDETIXA_Status)
+        TreeNodeAdd(Grp.Nodes, "状态监控", "State Display", Addr_ItemSelect.SYDETIXA_Status)
+        TreeNodeAdd(Grp.Nodes, "ECU数据显示", "ECU Display", Addr_ItemSelect.SYDETIXA_ECUData)
+        TreeNodeAdd(Grp.Nodes, "I/O口监控", "I/O Display", Addr_ItemSelect.SYDETIXA_IO_ID)
+        TreeNodeAdd(Grp.Nodes, "历史记录", "Alarm Log", Addr_ItemSelect.SYDETIXA_AlermLog)
+        TreeNodeAdd(Grp.Nodes, "事件记录", "Event Log", Addr_ItemSelect.SYDETIXA_EventLog)
+        TreeNodeAdd(Root.Nodes, "AIN8数据监控", "Data Display(AIN8)", Addr_ItemSelect.AIN8_Status)
+        TreeNodeAdd(Root.Nodes, "AIN23数据监控", "Data Display(AIN23)", Addr_ItemSelect.AIN23_Status)
+        TreeNodeAdd(Root.Nodes, "DIN16数据监控", "Data Display(DIN16)", Addr_ItemSelect.DIN16_Status)
+        TreeNodeAdd(Root.Nodes, "DOUT16数据监控", "Data Display(DOUT16)", Addr_ItemSelect.DOUT16_Status)
+        TreeNodeAdd(Root.Nodes, "AIN16-M01数据监控", "Data Display(AIN16-M01)", Addr_ItemSelect.AIN16_M01_Status)
+        TreeNodeAdd(Root.Nodes, "差值/平均值传感器数据监控", "Data Display(Diff/Aver)", Addr_ItemSelect.DiffAver_status)
+        '=================================================================================
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块校准", "Module Adjust", Addr_ItemSelect.TimerAccum_Adjust)
+        TreeNodeAdd(Root.Nodes, "日期/时间及累计数据", "Date/Time And Accumulation", Addr_ItemSelect.TimerAccum_Adjust)
+        TreeView1.EndUpdate()
+        SelectType = 9120
+    End Sub
+
+    ''' <summary>
+    ''' Builds the MIO14 tree with the same three roots: its settings and two sensors, its
+    ''' monitoring page and its calibration page.
+    ''' </summary>
+    Public Sub TreeLanguage_MIO14()
+        Dim Root As TreeNode
+        TreeView1.BeginUpdate()
+        TreeView1.Nodes.Clear()
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块配置", "Edit Config", Addr_ItemSelect.MIO14_Module)
+        TreeNodeAdd(Root.Nodes, "模块设置", "Module", Addr_ItemSelect.MIO14_Module)
+        TreeNodeAdd(Root.Nodes, "可编程传感器1", "Sensor 1", Addr_ItemSelect.MIO14_Sensor1)
+        TreeNodeAdd(Root.Nodes, "可编程传感器2", "Sensor 2", Addr_ItemSelect.MIO14_Sensor2)
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块监控", "Module Monitoring", Addr_ItemSelect.MIO14_Status)
+        TreeNodeAdd(Root.Nodes, "MIO14数据监控", "Data Display(MIO14)", Addr_ItemSelect.MIO14_Status)
+        Root = TreeNodeAdd(TreeView1.Nodes, "模块校准", "Module Adjust", Addr_ItemSelect.MIO14_Adjust)
+        TreeNodeAdd(Root.Nodes, "数据校准", "Data Adjust", Addr_ItemSelect.MIO14_Adjust)
+        TreeView1.EndUpdate()
+        SelectType = 570
+    End Sub
+
+    ''' <summary>
+    ''' Page tags of the tree nodes: TreeViewEvents opens the page of each value. Group nodes
+    ''' share the value of their first child.
+    ''' </summary>
+    Public Enum Addr_ItemSelect
+        Timer_Config = &H100000
+        AIN23_Config1_config = &H100010
+        AIN23_Config2_config = &H100011
+        AIN8_Config1_config = &H100012
+        AIN8_Config2_config = &H100013
+        AIN16M01_Config1_config = &H100014
+        AIN23_config = AIN23_Config1_config
+        AIN8_config = AIN8_Config1_config
+        AIN16M01_config = AIN16M01_Config1_config
+        Engine_Config = &H101000
+        ECUDis_config = &H101100
+        Power_config = &H101200
+        Speed_config = &H101300
+        Regulate_config = &H101400
+        Safety_config = &H101500
+        LouverExAirBaffle_config = &H101600
+        SYDETIXA_Config = &H102000
+        Prelube_Config = &H104000
+        Sensor_Config = &H105000
+        Sensor1_config = &H105000
+        Sensor2_config = &H105100
+        Sensor3_config = &H105200
+        Sensor4_config = &H105300
+        Sensor5_config = &H105400
+        Sensor6_config = &H105500
+        Sensor7_config = &H105600
+        Sensor8_config = &H105700
+        Sensor9_config = &H105800
+        Sensor10_config = &H105900
+        DigitalInput_config = &H106000
+        DigitalOutput_config = &H107000
+        ECUSensor_Config = &H108000
+        ECUSenMin_config = &H108000
+        AIN23_Config3_config = &H109000
+        AIN23_Config26_config = &H109100
+        DIN16_config = &H10A000
+        DIN16_Config1_config = &H10A000
+        DIN16_Config2_config = &H10A100
+        DOUT16_config = &H10B000
+        DOUT16_Config1_config = &H10B000
+        DOUT16_Config2_config = &H10B100
+        ' The A tree's extension group opens the first group it keeps, DOUT16.
+        ExtModField = &H10B000
+        AIN8_Config3_config = &H10C000
+        AIN8_Config11_config = &H10C100
+        AIN16M01_Config2_config = &H10D000
+        AIN16M01_Config3_config = &H10D001
+        AIN16M01_Config4_config = &H10D002
+        AIN16M01_Config5_config = &H10D003
+        AIN16M01_Config6_config = &H10D004
+        AIN16M01_Config7_config = &H10D005
+        AIN16M01_Config8_config = &H10D006
+        AIN16M01_Config9_config = &H10D007
+        AIN16M01_Config10_config = &H10D008
+        AIN16M01_Config11_config = &H10D009
+        AIN16M01_Config12_config = &H10D00A
+        AIN16M01_Config13_config = &H10D00B
+        AIN16M01_Config14_config = &H10D00C
+        DiffSensor_config = &H10E000
+        DiffSensor1_config = &H10E000
+        DiffSensor2_config = &H10E001
+        DiffSensor3_config = &H10E002
+        DiffSensor4_config = &H10E003
+        AverageSensor1_config = &H10E004
+        AverageSensor2_config = &H10E005
+        AverageSensor3_config = &H10E006
+        RPU_config = &H10F000
+        RPU_Config1_config = &H10F000
+        RPU_Config2_config = &H10F001
+        RPU_Config3_config = &H10F100
+        RPU_Config4_config = &H10F200
+        RPU_Config5_config = &H10F300
+        MIO14_config = &H10F400
+        SPNCode_config = &H10FF00
+        SPN01_10_config = &H10FF00
+        SPN11_20_config = &H10FF01
+        SPN21_30_config = &H10FF02
+        SPN31_40_config = &H10FF03
+        Custom_config = &H10FF10
+        Interface_config = &H10FF20
+        CustomInterface_config = &H10FF20
+        Interface1_config = &H10FF20
+        Interface2_config = &H10FF21
+        Interface3_config = &H10FF22
+        Interface4_config = &H10FF23
+        Interface5_config = &H10FF24
+        PreInterface_config = &H10FF2A
+        CustomStatusInterface_config = &H10FF2B
+        PLC_config = &H10FFFF
+        SYDETIXA_Status = &H110000
+        SYDETIXA_IO_ID = &H110100
+        SYDETIXA_AlermLog = &H110200
+        SYDETIXA_EventLog = &H110201
+        SYDETIXA_ECUData = &H110300
+        AIN8_Status = &H111000
+        AIN23_Status = &H112000
+        DIN16_Status = &H113000
+        DOUT16_Status = &H114000
+        AIN16_M01_Status = &H115000
+        DiffAver_status = &H116000
+        TimerAccum_Adjust = &H120000
+        Sensor_Cali = &H121000
+        MIO14_Module = &H150000
+        MIO14_Sensor1 = &H151000
+        MIO14_Sensor2 = &H152000
+        MIO14_Status = &H200000
+        MIO14_Adjust = &H210000
+    End Enum
 
 End Class

@@ -36,14 +36,16 @@ Partial Public Class FrmMain
     Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles Button1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.确定要取消), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             CancelFlag = 0
             Application.DoEvents()
         End If
     End Sub
 
-    Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles 在线更新ToolStripMenuItem.Click
         Dim temp_Version As String
         Dim w_Version_Num As String
         Dim result As Microsoft.VisualBasic.MsgBoxResult
@@ -125,8 +127,25 @@ Partial Public Class FrmMain
         End Try
     End Function
 
-    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles 打印PToolStripMenuItem.Click
         Call Fun_Name_init()
+        ' The configuration goes to PrintConfigTemp.hgm as Save writes it, and pd_PrintPage prints
+        ' that file on the default printer.
+        If Not SaveFile(Application.StartupPath + "\PrintConfigTemp.hgm") Then
+            MsgBox(Info(info_Text.打印发生错误), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+            Exit Sub
+        End If
+        printFont = New Font("Arial", 9)
+        PageNum = 0
+        Dim pd As New PrintDocument
+        AddHandler pd.PrintPage, AddressOf pd_PrintPage
+        Try
+            pd.Print()
+            MsgBox(Info(info_Text.打印完毕), MsgBoxStyle.Information, Info(info_Text.提示))
+        Catch ex As Exception
+            MsgBox(Info(info_Text.打印发生错误) & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, Info(info_Text.错误))
+        End Try
     End Sub
 
     Private printFont As Font
@@ -218,7 +237,8 @@ Partial Public Class FrmMain
         End If
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles Button2.Click
         If Not tools_bool Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -236,7 +256,8 @@ Partial Public Class FrmMain
         tools_bool = Not tools_bool
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles Button3.Click
         If Me.Panel3.Visible Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -252,7 +273,8 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles Button3.MouseEnter
         If tools_bool Then
             Me.Panel1.Width = Panel1_With
             Me.Panel2.Visible = True
@@ -261,10 +283,12 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub Splitter2_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs)
+    Private Sub Splitter2_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) _
+            Handles Splitter2.SplitterMoved
         Panel1_With = Panel1.Width
     End Sub
-    Public Sub Label1_Click()
+    Public Sub Label1_Click() _
+            Handles Label1.Click
         If tools_bool And Me.Panel3.Visible Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -274,7 +298,8 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HMC9000ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HMC9000ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles HMC9000AMenuItem1.Click, HMC9000AMenuItem2.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
@@ -311,7 +336,8 @@ Partial Public Class FrmMain
             ModuleVer = 0
         End If
     End Sub
-    Private Sub MIO14ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MIO14ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles MIO14ToolStripMenuItem.Click, MIO14ToolStripMenuItem1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
@@ -320,6 +346,7 @@ Partial Public Class FrmMain
             InitValue(0) = mpname
             Me.Text = mpname
             TreeLanguage_MIO14()
+            ControlType = 570
             Initial_Value.InitConfig_Init()
             InitConfig_MIO14.CopyTo(IndataConfig_MIO14, 0)
             Config_To_String(False)
@@ -428,7 +455,8 @@ Partial Public Class FrmMain
         IpAddr1.Top = 26
     End Sub
 
-    Private Sub SYDETIXSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SYDETIXSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles SYDETIXSToolStripMenuItem.Click, SYDETIXSToolStripMenuItem1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
 

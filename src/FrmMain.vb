@@ -53,8 +53,9 @@ Partial Public Class FrmMain
    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
    Friend WithEvents IpAddr1 As IpAddr
 
-   Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-       For i As Byte = 0 To 端口UToolStripMenuItem.DropDownItems.Count
+   Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles 端口UToolStripMenuItem.DropDownItemClicked
+       For i As Byte = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
            ' The loop stops at the first selected entry and copies its index to the port combo
            ' box.
            If 端口UToolStripMenuItem.DropDownItems(i).Selected Then
@@ -64,12 +65,14 @@ Partial Public Class FrmMain
        Next
    End Sub
 
-   Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) _
+           Handles 端口UToolStripMenuItem.DropDownOpening
 
        端口UToolStripMenuItem.DropDownItems.Item(ToolStripSplitButton1.SelectedIndex).Select()
    End Sub
 
-   Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ToolStripSplitButton1.SelectedIndexChanged
        InitValue(2) = ToolStripSplitButton1.Text
        ' Any text other than "USB" or "TCP/IP" is treated as a serial port. ComStyle is 1 for
        ' serial, 2 for USB and 3 for TCP/IP.
@@ -104,7 +107,8 @@ Partial Public Class FrmMain
 
    End Sub
 
-   Private Sub ToolStripMenuItemNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub ToolStripMenuItemNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click
        ' Baud rate applies only to the serial port. For USB and TCP/IP nothing changes.
        If InitValue(2) = "USB" Then
        Else
@@ -141,7 +145,8 @@ Partial Public Class FrmMain
 
    End Sub
 
-   Private Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles TmrMain.Tick
        ' The timer is stopped while HMC9000_Main polls so a slow poll cannot overlap the next
        ' tick. It is restarted only at the end, after the interval for the next tick has been
        ' chosen.
@@ -252,7 +257,8 @@ Partial Public Class FrmMain
        Help.ShowHelp(Me, FN)
    End Sub
 
-   Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click
        If MsgBox(Info(info_Text.确定要读取配置吗), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
            ' The read also runs in the polling loop, and WorkNum 4 starts it.
            ComCmd.RConfig = True
@@ -265,7 +271,8 @@ Partial Public Class FrmMain
        ModuleVer = CStr(RealTimeData(87))
    End Sub
 
-   Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ToolStripButton8.Click, 写入配置WToolStripMenuItem.Click
 
 
        If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
@@ -282,11 +289,13 @@ Partial Public Class FrmMain
        End If
    End Sub
 
-   Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ToolStripButton7.Click
        ComCheck()
    End Sub
 
-   Private Sub 中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub 中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles 中文ToolStripMenuItem.Click, 简体中文ToolStripMenuItem.Click
        Try
            英文ToolStripMenuItem.Checked = False
            中文ToolStripMenuItem.Checked = True
@@ -359,7 +368,8 @@ Partial Public Class FrmMain
    ''' This mirrors the Chinese handler with InitValue(1) = 1. The two handlers must be changed
    ''' together.
    ''' </summary>
-   Private Sub 英文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub 英文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles 英文ToolStripMenuItem.Click, EnglishToolStripMenuItem.Click
        Try
            英文ToolStripMenuItem.Checked = True
            中文ToolStripMenuItem.Checked = False
@@ -500,7 +510,8 @@ Partial Public Class FrmMain
    End Function
 
 
-   Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
        ' A quick save is tried only when the stored path is longer than 5 characters and
        ' ToolStripTB4 is False. Otherwise, or if the save fails, Save As opens.
        If Len(ToolStripTextBox4.Text) > 5 And ToolStripTB4 = False Then
@@ -512,7 +523,8 @@ Partial Public Class FrmMain
        End If
    End Sub
 
-   Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles 另存为ToolStripMenuItem.Click
        Dim SFD As New SaveFileDialog
        Dim c As Integer = 0
        Dim x As Integer = 0
@@ -528,6 +540,7 @@ Partial Public Class FrmMain
                ' The chosen path is kept in the text box and becomes the target of later quick
                ' saves. Cancelling leaves the previous path unchanged.
                ToolStripTextBox4.Text = .FileName
+               ToolStripTB4 = False
                ToolStripTextBox4.Visible = True
                If SaveFile(ToolStripTextBox4.Text) Then
                    MsgBox(Info(info_Text.文件保存成功), MsgBoxStyle.Exclamation, Info(info_Text.保存))
@@ -536,6 +549,224 @@ Partial Public Class FrmMain
                End If
            End If
        End With
+   End Sub
+
+   ''' <summary>
+   ''' Start-up: Works loads the settings and tables (it reaches FrmMain, so it runs here and not
+   ''' in the constructor), the port box is filled, the language of InitValue(1) is applied while
+   ''' LFlag is still False, and the first node is selected so that fr is set before the first
+   ''' TmrMain tick.
+   ''' </summary>
+   Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
+           Handles MyBase.Load
+       Works()
+       ComCheck()
+       Panel1_With = Panel1.Width
+       If InitValue(1) = 1 Then
+           英文ToolStripMenuItem_Click(sender, e)
+       Else
+           中文ToolStripMenuItem_Click(sender, e)
+       End If
+       LFlag = True
+       Me.Text = InitValue(0)
+       TreeView1.Nodes(0).Expand()
+       TreeView1.SelectedNode = TreeView1.Nodes(0)
+   End Sub
+
+   ''' <summary>
+   ''' The settings are saved, the page is closed so that it writes back, and the links are
+   ''' closed.
+   ''' </summary>
+   Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
+           Handles Me.FormClosing
+       TmrMain.Stop()
+       SaveConfig()
+       If Not fr Is Nothing Then fr.Close()
+       If COM.IsOpen Then COM.Close()
+       If Not TCPClient Is Nothing Then
+           TCPClient.DisConnect()
+           TCPClient = Nothing
+       End If
+       ' The USB link needs the Windows HID libraries; where they are missing there is nothing
+       ' to close.
+       Try
+           USB_HID.CloseUsb()
+       Catch ex As Exception
+       End Try
+   End Sub
+
+   ''' <summary>
+   ''' The current page is closed first: pages write back on FormClosed, and TreeViewEvents
+   ''' changes the index globals the next page reads.
+   ''' </summary>
+   Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) _
+           Handles TreeView1.AfterSelect
+       If Not fr Is Nothing Then fr.Close()
+       Tag_treeview = e.Node.Tag
+       TreeViewEvents(e.Node.Text)
+   End Sub
+
+   ''' <summary>
+   ''' Fills the port box and the port menu, in the same order, with the serial ports, "USB" and
+   ''' "TCP/IP", and selects InitValue(2) again (USB when that port is gone), which opens it.
+   ''' </summary>
+   Sub ComCheck()
+       Dim Ports As New List(Of String)(SerialPort.GetPortNames())
+       Ports.Add("USB")
+       Ports.Add("TCP/IP")
+       ToolStripSplitButton1.Items.Clear()
+       端口UToolStripMenuItem.DropDownItems.Clear()
+       For Each p As String In Ports
+           ToolStripSplitButton1.Items.Add(p)
+           端口UToolStripMenuItem.DropDownItems.Add(p)
+       Next
+       If Ports.Contains(InitValue(2)) Then
+           ToolStripSplitButton1.SelectedIndex = Ports.IndexOf(InitValue(2))
+       Else
+           ToolStripSplitButton1.SelectedIndex = Ports.IndexOf("USB")
+       End If
+   End Sub
+
+   ''' <summary>
+   ''' The module address box sets the Modbus slave address of the serial link (1 to 247);
+   ''' other text leaves ModAddr as it was.
+   ''' </summary>
+   Private Sub ToolStripTextBox3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
+           Handles ToolStripTextBox3.TextChanged
+       If Val(ToolStripTextBox3.Text) >= 1 And Val(ToolStripTextBox3.Text) <= 247 Then
+           ModAddr = Val(ToolStripTextBox3.Text)
+       End If
+   End Sub
+
+   ''' <summary>
+   ''' The Module menu switches the model (after a read from the module, or by hand) without
+   ''' touching the configuration tables.
+   ''' </summary>
+   Private Sub ModuleMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles HMC9000AMenuItem.Click, HMC9000SMenuItem.Click, MIO14MenuItem.Click
+       HMC9000AMenuItem.Checked = sender Is HMC9000AMenuItem
+       HMC9000SMenuItem.Checked = sender Is HMC9000SMenuItem
+       MIO14MenuItem.Checked = sender Is MIO14MenuItem
+       If sender Is HMC9000SMenuItem Then
+           InitValue(0) = "SYDETIXS"
+           ControlType = 9120
+           TreeLanguage_9100S()
+       ElseIf sender Is MIO14MenuItem Then
+           InitValue(0) = "MIO14"
+           ControlType = 570
+           TreeLanguage_MIO14()
+       Else
+           InitValue(0) = "SYDETIXA"
+           ControlType = 9100
+           TreeLanguage_9100A()
+       End If
+       Me.Text = InitValue(0)
+   End Sub
+
+   Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+       Dim OFD As New OpenFileDialog
+       OFD.Filter = "config.hgm|*.hgm"
+       If OFD.ShowDialog = DialogResult.OK Then OpenFile(OFD.FileName)
+   End Sub
+
+   ''' <summary>
+   ''' Reads a configuration file back as SaveFile writes it: the header (file version, module
+   ''' software, model), the 8116 numeric words, the 325 Chinese and 325 English strings, and for
+   ''' SYDETIXA and SYDETIXS the PLC section. The model switches as the Module menu does, and the
+   ''' page shown reloads.
+   ''' </summary>
+   Private Function OpenFile(ByVal FileName As String) As Boolean
+       Dim FileNum As Integer
+       Dim i As Integer
+       Dim line As String
+       ' Numeric lines hold their value after the last "=".
+       Dim Num = Function(s As String) Val(Mid(s, InStrRev(s, "=") + 1))
+       If Not File.Exists(FileName) Then
+           MsgBox(Info(info_Text.文件不存在), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+           Return False
+       End If
+       Try
+           Initial_Value.Fun_Name_init()
+           FileNum = FreeFile()
+           FileOpen(FileNum, FileName, OpenMode.Input)
+           line = LineInput(FileNum)
+           If Not line.StartsWith("File version = Ver") Then
+               FileClose(FileNum)
+               MsgBox(Info(info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+               Return False
+           End If
+           FileVer = Val(Replace(Mid(line, 19), ".", ""))
+           ModuleVer = Mid(LineInput(FileNum), 20)
+           line = LineInput(FileNum)
+           Select Case Mid(line, InStr(line, " = ") + 3)
+               Case "SYDETIXS"
+                   ModuleMenuItem_Click(HMC9000SMenuItem, EventArgs.Empty)
+               Case "MIO14"
+                   ModuleMenuItem_Click(MIO14MenuItem, EventArgs.Empty)
+               Case Else
+                   ModuleMenuItem_Click(HMC9000AMenuItem, EventArgs.Empty)
+           End Select
+           For i = 0 To 8115
+               IndataConfig_SYDETIX(i) = Num(LineInput(FileNum))
+           Next
+           ' String lines are "name = text"; the text keeps its spaces.
+           For i = 8116 To 8765
+               line = Mid(LineInput(FileNum), Len(GetName(i) & " = ") + 1)
+               If i < 8441 Then
+                   Config_string_define_CN(i - 8116) = line
+               Else
+                   Config_string_define_US(i - 8441) = line
+               End If
+           Next
+           String_To_Config()
+           If InitValue(0) = "SYDETIXA" Or InitValue(0) = "SYDETIXS" Then
+               LineInput(FileNum)
+               For i = 0 To PLC_Timer_Data.Length - 1
+                   PLC_Timer_Data(i) = Num(LineInput(FileNum))
+               Next
+               For i = 0 To PLC_Counter_Data.Length - 1
+                   PLC_Counter_Data(i) = Num(LineInput(FileNum))
+               Next
+               For i = 0 To PLC_Function_Data.Length - 1
+                   PLC_Function_Data(i) = Num(LineInput(FileNum))
+               Next
+               PLC_Count = Num(LineInput(FileNum))
+               ReDim PLC_Logic_Data(799, 15)
+               For i = 0 To PLC_Count * 16 - 1
+                   PLC_Logic_Data(i \ 16, i Mod 16) = Num(LineInput(FileNum))
+               Next
+           End If
+           FileClose(FileNum)
+       Catch ex As Exception
+           FileClose(FileNum)
+           MsgBox(Info(info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+           Return False
+       End Try
+       ReadWriteFlag = 1
+       fr.Enabled = False
+       fr.Enabled = True
+       ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+       ToolStripLabel4.Visible = True
+       ToolStripTextBox4.Text = FileName
+       ToolStripTextBox4.Visible = True
+       ToolStripTB4 = False
+       Return True
+   End Function
+
+   Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles ExitToolStripMenuItem.Click
+       Close()
+   End Sub
+
+   Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles AboutToolStripMenuItem.Click
+       MsgBox("SYDETIX  V" & SoftwareNumber, MsgBoxStyle.Information, Info(info_Text.关于))
+   End Sub
+
+   Private Sub 操作权限ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+           Handles 操作权限ToolStripMenuItem.Click
+       InPW.ShowDialog()
    End Sub
 
 End Class

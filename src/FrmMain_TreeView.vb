@@ -65,6 +65,8 @@ Partial Public Class FrmMain
                 fr = Frm_Engine_Speed
             Case &H101400     '发动机车速1634
                 fr = Frm_Engine_Speed1
+            Case &H101500 '安保设置
+                fr = Frm_Engine_Safety
             Case &H101600 '发动机转速刷窗
                 fr = Frm_Engine_Window
             Case &H102000 '模块参数
@@ -268,13 +270,21 @@ Partial Public Class FrmMain
         fr.Text = TextStr
         fr.AutoScroll = True
         fr.AutoSize = True
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        ' GrowAndShrink on a maximized MDI child resizes it without end under Mono.
+        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
         ' MdiParent has to be set before Show so the page opens inside this window, not as a
         ' separate top-level form.
         fr.MdiParent = Me
         fr.ControlBox = False
         fr.WindowState = System.Windows.Forms.FormWindowState.Maximized
         fr.Show()
+    End Sub
+
+    ''' <summary>
+    ''' A click on the page collapses the auto-hidden tool panel, as a click on the caption does.
+    ''' </summary>
+    Sub GetText(ByVal sender As Object, ByVal e As System.EventArgs)
+        Label1_Click()
     End Sub
 
 End Class
