@@ -568,7 +568,9 @@ Partial Public Class FrmMain
            中文ToolStripMenuItem_Click(sender, e)
        End If
        LFlag = True
-       Me.Text = InitValue(0)
+       ' The model last used sets ControlType, the tree and the title, so that a later language
+       ' switch rebuilds the tree of that model.
+       SelectModel(InitValue(0))
        TreeView1.Nodes(0).Expand()
        TreeView1.SelectedNode = TreeView1.Nodes(0)
    End Sub
@@ -663,6 +665,19 @@ Partial Public Class FrmMain
        Me.Text = InitValue(0)
    End Sub
 
+   ''' <summary>
+   ''' Switches to the model named as InitValue(0) names it; any other name means SYDETIXA.
+   ''' </summary>
+   Private Sub SelectModel(ByVal Name As String)
+       If Name = "SYDETIXS" Then
+           ModuleMenuItem_Click(HMC9000SMenuItem, EventArgs.Empty)
+       ElseIf Name = "MIO14" Then
+           ModuleMenuItem_Click(MIO14MenuItem, EventArgs.Empty)
+       Else
+           ModuleMenuItem_Click(HMC9000AMenuItem, EventArgs.Empty)
+       End If
+   End Sub
+
    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
            Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
        Dim OFD As New OpenFileDialog
@@ -699,14 +714,7 @@ Partial Public Class FrmMain
            FileVer = Val(Replace(Mid(line, 19), ".", ""))
            ModuleVer = Mid(LineInput(FileNum), 20)
            line = LineInput(FileNum)
-           Select Case Mid(line, InStr(line, " = ") + 3)
-               Case "SYDETIXS"
-                   ModuleMenuItem_Click(HMC9000SMenuItem, EventArgs.Empty)
-               Case "MIO14"
-                   ModuleMenuItem_Click(MIO14MenuItem, EventArgs.Empty)
-               Case Else
-                   ModuleMenuItem_Click(HMC9000AMenuItem, EventArgs.Empty)
-           End Select
+           SelectModel(Mid(line, InStr(line, " = ") + 3))
            For i = 0 To 8115
                IndataConfig_SYDETIX(i) = Num(LineInput(FileNum))
            Next
