@@ -264,6 +264,7 @@ Public Class ShellTests
 
     <Fact>
     Public Sub OperatePasswordSetsThePower()
+        Dim Kept() As String = InitValue.Clone()
         InitValue(4) = "t1"
         InitValue(5) = "t2"
         InitValue(6) = "eng"
@@ -283,6 +284,7 @@ Public Class ShellTests
         Main.操作权限ToolStripMenuItem.PerformClick()
         Assert.Equal(3, OperatePower)
         OperatePower = 0
+        Kept.CopyTo(InitValue, 0)
     End Sub
 
     <Fact>
@@ -303,5 +305,16 @@ Public Class ShellTests
             WorkNum = Work
             Main.ToolStripButton8.Enabled = False
         End Try
+    End Sub
+    <Fact>
+    Public Sub ExitSavesTheSettingsAndClosesThePage()
+        Dim Page As Form = Main.fr
+        InitValue(3) = "19200"
+        Main.ExitToolStripMenuItem.PerformClick()
+        Assert.True(Main.IsDisposed)
+        Assert.True(Page.IsDisposed)
+        Assert.Equal("19200", Global.SYDETIX.My.MySettingsProperty.Settings.Bit)
+        InitValue(3) = "9600"
+        SaveConfig()
     End Sub
 End Class
