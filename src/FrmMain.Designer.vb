@@ -356,7 +356,6 @@ Partial Class FrmMain
         '
         'ToolStripSplitButton1
         '
-        Me.ToolStripSplitButton1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ToolStripSplitButton1.Name = "ToolStripSplitButton1"
         Me.ToolStripSplitButton1.Size = New System.Drawing.Size(90, 25)
         '

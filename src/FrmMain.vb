@@ -68,7 +68,7 @@ Partial Public Class FrmMain
    Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) _
            Handles 端口UToolStripMenuItem.DropDownOpening
 
-       端口UToolStripMenuItem.DropDownItems.Item(ToolStripSplitButton1.SelectedIndex).Select()
+       If ToolStripSplitButton1.SelectedIndex >= 0 Then 端口UToolStripMenuItem.DropDownItems.Item(ToolStripSplitButton1.SelectedIndex).Select()
    End Sub
 
    Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -627,6 +627,15 @@ Partial Public Class FrmMain
        Else
            ToolStripSplitButton1.SelectedIndex = Ports.IndexOf("USB")
        End If
+   End Sub
+
+   ''' <summary>
+   ''' A port name typed into the box (a serial device path not in the list) is taken with Enter,
+   ''' as a choice from the list is.
+   ''' </summary>
+   Private Sub ToolStripSplitButton1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
+           Handles ToolStripSplitButton1.KeyDown
+       If e.KeyCode = Keys.Enter Then ToolStripSplitButton1_SelectedIndexChanged(sender, e)
    End Sub
 
    ''' <summary>

@@ -156,6 +156,12 @@ Public Class ShellTests
             Assert.Equal(3, ComStyle)
             Assert.True(Main.IpAddr1.Visible)
             Assert.False(Main.ToolStripTextBox3.Visible)
+            ' A serial device path typed into the box is taken with Enter.
+            Main.ToolStripSplitButton1.Text = "/dev/shell-test-port"
+            Run("ToolStripSplitButton1_KeyDown", Main.ToolStripSplitButton1, New KeyEventArgs(Keys.Enter))
+            Assert.Equal("/dev/shell-test-port", InitValue(2))
+            Assert.Equal(1, ComStyle)
+            Assert.True(Main.ToolStripTextBox3.Visible)
         Finally
             Main.ToolStripSplitButton1.SelectedIndex = n - 2
         End Try
