@@ -554,8 +554,8 @@ Partial Public Class FrmMain
    ''' <summary>
    ''' Start-up: Works loads the settings and tables (it reaches FrmMain, so it runs here and not
    ''' in the constructor), the port box is filled, the language of InitValue(1) is applied while
-   ''' LFlag is still False, and the first node is selected so that fr is set before the first
-   ''' TmrMain tick.
+   ''' LFlag is still False, the saved model is chosen, and the first node is selected so that fr
+   ''' is set before the first TmrMain tick.
    ''' </summary>
    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
            Handles MyBase.Load
