@@ -20,6 +20,11 @@ Public Class Frm_ConfigBlock
     Private Group As GroupBox
     Private GroupY, Column, ButtonX, PageY As Integer
 
+    Public Sub New()
+        ' The designer pages name the form after its class; the main window reads fr.Name.
+        Name = Me.GetType().Name
+    End Sub
+
     ''' <summary>
     ''' Adds the groups, buttons, words and strings of the page; runs once, on Load.
     ''' </summary>

@@ -14,6 +14,7 @@ Public Class ResxTests
             ' The tables as HMC9000MainF.Works sizes and fills them.
             ReDim Define.IndataConfig_SYDETIX(Define.TotalConfigNum)
             ReDim Define.RealTimeData(299)
+            ReDim Define.IndataConfig_MIO14(133)
             Define.InitValue(1) = "0"
             Initial_Value.InitConfig_Init()
             Define.InitConfig_SYDETIX.CopyTo(Define.IndataConfig_SYDETIX, 0)
