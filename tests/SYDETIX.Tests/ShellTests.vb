@@ -10,6 +10,7 @@ Imports System.Windows.Forms
 ''' dialogs are handed once to OnDialog, then closed.
 ''' </summary>
 Public Class ShellTests
+    Inherits ProgramState
     Private ReadOnly Main As FrmMain
     Private Shared WithEvents Answerer As Timer
     Private Shared ReadOnly Said As New List(Of String)
@@ -17,16 +18,22 @@ Public Class ShellTests
     Private Shared OnDialog As Action(Of Form)
 
     Public Sub New()
-        If Answerer Is Nothing Then
-            Answerer = New Timer With {.Interval = 20}
-            Answerer.Start()
-        End If
+        If Answerer Is Nothing Then Answerer = New Timer With {.Interval = 20}
+        Answerer.Start()
         Main = Global.SYDETIX.My.MyProject.Forms.FrmMain
         If Not Main.Visible Then Main.Show()
         Main.TmrMain.Stop()
         Said.Clear()
         Handled.Clear()
         OnDialog = Nothing
+    End Sub
+
+    ''' <summary>The answerer and the poll timer stop, so that they touch no other class's dialogs
+    ''' or link.</summary>
+    Public Overrides Sub Dispose()
+        Answerer.Stop()
+        If Not Main.IsDisposed Then Main.TmrMain.Stop()
+        MyBase.Dispose()
     End Sub
 
     Private Shared Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
@@ -270,7 +277,6 @@ Public Class ShellTests
 
     <Fact>
     Public Sub OperatePasswordSetsThePower()
-        Dim Kept() As String = InitValue.Clone()
         InitValue(4) = "t1"
         InitValue(5) = "t2"
         InitValue(6) = "eng"
@@ -289,8 +295,6 @@ Public Class ShellTests
                    End Sub
         Main.操作权限ToolStripMenuItem.PerformClick()
         Assert.Equal(3, OperatePower)
-        OperatePower = 0
-        Kept.CopyTo(InitValue, 0)
     End Sub
 
     <Fact>
