@@ -5,7 +5,7 @@ Imports System.IO
 ' image. The steps' MsgBox and password dialogs are left out: the tests call the functions the steps
 ' run, in the steps' order.
 Public Class CommsTests
-    Implements IDisposable
+    Inherits ProgramState
 
     Private StandIn As Process
     Private ReadOnly DataFile As String = Path.GetTempFileName()
@@ -23,14 +23,10 @@ Public Class CommsTests
         ReDim Define.ModConfig_MIO14(133)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Define.TCPClient IsNot Nothing Then Define.TCPClient.DisConnect()
-        Define.TCPClient = Nothing
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         If StandIn IsNot Nothing AndAlso Not StandIn.HasExited Then StandIn.Kill()
         File.Delete(DataFile)
-        Define.USB_Com = False
-        Define.ComCmd = New Define.Cmd
-        Define.WorkNum = 0
     End Sub
 
     ''' <summary>Starts the stand-in on a free port with the given image and connects the program's

@@ -64,6 +64,7 @@ Public Class CoreTests
                                        Return {stale, good.Take(8).ToArray(), good.Skip(8).ToArray()}
                                    End Function)
         Dim c = Connected(port)
+        ModAddr = 0
         Try
             c.WriteAsyncData(6200, 2, 3, Nothing)
             Assert.False(c.ReadSuccess)

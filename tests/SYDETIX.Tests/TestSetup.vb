@@ -3,14 +3,13 @@
 
 ''' <summary>
 ''' Keeps the program's link and mode globals as a test class found them and gives them back on
-''' Dispose, so that one class's leftovers (a model address, a password right, a pending write,
+''' Dispose, so that one class's leftovers (a password right, a pending write,
 ''' an open client) do not steer the next one.
 ''' </summary>
 Public Class ProgramState
     Implements IDisposable
 
     Private ReadOnly Kept() As String = Define.InitValue.Clone()
-    Private ReadOnly Addr As Byte = Define.ModAddr
     Private ReadOnly Style As Byte = Define.ComStyle
     Private ReadOnly Power As Byte = Define.OperatePower
     Private ReadOnly Flag As Byte = Define.ReadWriteFlag
@@ -25,7 +24,6 @@ Public Class ProgramState
             Define.TCPClient = Client
         End If
         Kept.CopyTo(Define.InitValue, 0)
-        Define.ModAddr = Addr
         Define.ComStyle = Style
         Define.OperatePower = Power
         Define.ReadWriteFlag = Flag
