@@ -269,8 +269,8 @@ Partial Public Class FrmMain
         Text = Text & "  V1.0.0.1"
         fr.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = True
-        ' GrowAndShrink on a maximized MDI child resizes it without end under Mono.
+        ' No AutoSize: on a maximized MDI child whose contents outgrow the window, Mono's layout and
+        ' MDI manager resize it back and forth without end, and no timer or dialog gets a turn.
         fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
         ' MdiParent has to be set before Show so the page opens inside this window, not as a
         ' separate top-level form.

@@ -20,19 +20,22 @@ Public Class ShellTests
     Public Sub New()
         If Answerer Is Nothing Then Answerer = New Timer With {.Interval = 20}
         Answerer.Start()
+        ' Each test starts the window anew; one that other classes' polling steps reached before it
+        ' was ever shown is dropped first.
+        Global.SYDETIX.My.MyProject.Forms.FrmMain = Nothing
         Main = Global.SYDETIX.My.MyProject.Forms.FrmMain
-        If Not Main.Visible Then Main.Show()
+        Main.Show()
         Main.TmrMain.Stop()
         Said.Clear()
         Handled.Clear()
         OnDialog = Nothing
     End Sub
 
-    ''' <summary>The answerer and the poll timer stop, so that they touch no other class's dialogs
-    ''' or link.</summary>
+    ''' <summary>The answerer stops and the window goes (without Exit's settings save), so that
+    ''' neither touches another class's dialogs, link or message loop.</summary>
     Public Overrides Sub Dispose()
         Answerer.Stop()
-        If Not Main.IsDisposed Then Main.TmrMain.Stop()
+        Global.SYDETIX.My.MyProject.Forms.FrmMain = Nothing
         MyBase.Dispose()
     End Sub
 
