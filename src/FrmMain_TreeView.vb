@@ -269,9 +269,10 @@ Partial Public Class FrmMain
         Text = Text & "  V1.0.0.1"
         fr.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = True
-        ' GrowAndShrink on a maximized MDI child resizes it without end under Mono.
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
+        ' AutoSize on a maximized MDI child larger than the window resizes it without end under
+        ' Mono, and the window stops painting.
+        fr.AutoSize = False
+        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         ' MdiParent has to be set before Show so the page opens inside this window, not as a
         ' separate top-level form.
         fr.MdiParent = Me

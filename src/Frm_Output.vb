@@ -359,6 +359,9 @@ Public Class Frm_Output
     ''' </summary>
     Public Sub getContent(ByVal index As Integer, ByVal Alarmflag As Boolean)
 
+        ' Under Mono the page is activated, and its first radio button checked, before Load has
+        ' built the arrays; ReadValue sets the buttons again then.
+        If combs1 Is Nothing Then Exit Sub
         If Alarmflag Then
             combs1(index).Items.Clear()
             Common.AddComboItem(combs1(index), ParaSet.Output106_C, ParaSet.Output106_E)
