@@ -176,6 +176,9 @@ Public Class Frm_ConfigBlock
         Try
             Dim words As UShort() = Table()
             For Each w In WordBoxes
+                ' Under Mono a typed value can stay out of Value once a dialog has disabled the
+                ' page (Write Config asks first); the text shown is what is stored.
+                w.Value.Value = Math.Min(w.Value.Maximum, Math.Max(w.Value.Minimum, CDec(Val(w.Value.Text))))
                 words(w.Key) = w.Value.Value
             Next
             For Each s In StringBoxes
