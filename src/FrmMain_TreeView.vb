@@ -269,9 +269,10 @@ Partial Public Class FrmMain
         Text = Text & "  V1.0.0.1"
         fr.Text = TextStr
         fr.AutoScroll = True
-        ' No AutoSize: on a maximized MDI child whose contents outgrow the window, Mono's layout and
-        ' MDI manager resize it back and forth without end, and no timer or dialog gets a turn.
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
+        ' AutoSize on a maximized MDI child larger than the window resizes it back and forth
+        ' without end under Mono: the window stops painting and no timer or dialog gets a turn.
+        fr.AutoSize = False
+        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         ' MdiParent has to be set before Show so the page opens inside this window, not as a
         ' separate top-level form.
         fr.MdiParent = Me
