@@ -206,6 +206,16 @@ Public Class Frm_ConfigBlock
     ''' The buttons of the analog sensor whose 45-word slot starts at addr: its running states
     ''' (Frm_SensorRange) and, when curve is set, its curve (Frm_curve).
     ''' </summary>
+    ''' <summary>
+    ''' An analog sensor page: the 45 Sensor_Config words of sensor Sensor_Frm_Num of the table
+    ''' that starts at first, with its running-state and curve buttons.
+    ''' </summary>
+    Protected Sub AddSensor(ByVal first As Integer)
+        Dim addr As Integer = first + 45 * (Sensor_Frm_Num - 1)
+        AddSensorButtons(addr, True)
+        AddWords(addr, 45, GetType(Sensor_Config), addr)
+    End Sub
+
     Protected Sub AddSensorButtons(ByVal addr As Integer, ByVal curve As Boolean)
         AddButton(IIf(InitValue(1) = 0, "运行状态", "Running Status"), Sub()
                                                                        Sensor_Addr = addr

@@ -73,9 +73,7 @@ End Class
 Public Class Frm_Sensor_9100A
     Inherits Frm_ConfigBlock
     Protected Overrides Sub SetRange()
-        Dim addr As Integer = 224 + 45 * (Sensor_Frm_Num - 1)
-        AddSensorButtons(addr, True)
-        AddWords(addr, 45, GetType(Sensor_Config), addr)
+        AddSensor(224)
     End Sub
 End Class
 
@@ -93,9 +91,7 @@ End Class
 Public Class Frm_Sensor_AIN23
     Inherits Frm_ConfigBlock
     Protected Overrides Sub SetRange()
-        Dim addr As Integer = 1912 + 45 * (Sensor_Frm_Num - 1)
-        AddSensorButtons(addr, True)
-        AddWords(addr, 45, GetType(Sensor_Config), addr)
+        AddSensor(1912)
     End Sub
 End Class
 
@@ -103,9 +99,7 @@ End Class
 Public Class Frm_Sensor_AIN8
     Inherits Frm_ConfigBlock
     Protected Overrides Sub SetRange()
-        Dim addr As Integer = 4654 + 45 * (Sensor_Frm_Num - 1)
-        AddSensorButtons(addr, True)
-        AddWords(addr, 45, GetType(Sensor_Config), addr)
+        AddSensor(4654)
     End Sub
 End Class
 
@@ -113,9 +107,7 @@ End Class
 Public Class Frm_Sensor_AIN16M01
     Inherits Frm_ConfigBlock
     Protected Overrides Sub SetRange()
-        Dim addr As Integer = 6409 + 45 * (Sensor_Frm_Num - 1)
-        AddSensorButtons(addr, True)
-        AddWords(addr, 45, GetType(Sensor_Config), addr)
+        AddSensor(6409)
     End Sub
 End Class
 
