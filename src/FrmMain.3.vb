@@ -36,16 +36,14 @@ Partial Public Class FrmMain
     Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.确定要取消), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             CancelFlag = 0
             Application.DoEvents()
         End If
     End Sub
 
-    Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles 在线更新ToolStripMenuItem.Click
+    Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在线更新ToolStripMenuItem.Click
         Dim temp_Version As String
         Dim w_Version_Num As String
         Dim result As Microsoft.VisualBasic.MsgBoxResult
@@ -127,8 +125,7 @@ Partial Public Class FrmMain
         End Try
     End Function
 
-    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles 打印PToolStripMenuItem.Click
+    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
         Call Fun_Name_init()
         ' The configuration goes to PrintConfigTemp.hgm as Save writes it, and pd_PrintPage prints
         ' that file on the default printer.
@@ -237,8 +234,7 @@ Partial Public Class FrmMain
         End If
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Not tools_bool Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -256,8 +252,7 @@ Partial Public Class FrmMain
         tools_bool = Not tools_bool
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If Me.Panel3.Visible Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -273,8 +268,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles Button3.MouseEnter
+    Private Sub Button3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.MouseEnter
         If tools_bool Then
             Me.Panel1.Width = Panel1_With
             Me.Panel2.Visible = True
@@ -283,12 +277,10 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub Splitter2_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) _
-            Handles Splitter2.SplitterMoved
+    Private Sub Splitter2_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles Splitter2.SplitterMoved
         Panel1_With = Panel1.Width
     End Sub
-    Public Sub Label1_Click() _
-            Handles Label1.Click
+    Public Sub Label1_Click() Handles Label1.Click
         If tools_bool And Me.Panel3.Visible Then
             Me.Panel3.Visible = False
             Me.Splitter2.Visible = False
@@ -298,8 +290,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HMC9000ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles HMC9000AMenuItem1.Click, HMC9000AMenuItem2.Click
+    Private Sub HMC9000ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HMC9000AMenuItem1.Click, HMC9000AMenuItem2.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
@@ -336,8 +327,7 @@ Partial Public Class FrmMain
             ModuleVer = 0
         End If
     End Sub
-    Private Sub MIO14ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles MIO14ToolStripMenuItem.Click, MIO14ToolStripMenuItem1.Click
+    Private Sub MIO14ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIO14ToolStripMenuItem.Click, MIO14ToolStripMenuItem1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
@@ -455,8 +445,7 @@ Partial Public Class FrmMain
         IpAddr1.Top = 26
     End Sub
 
-    Private Sub SYDETIXSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-            Handles SYDETIXSToolStripMenuItem.Click, SYDETIXSToolStripMenuItem1.Click
+    Private Sub SYDETIXSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SYDETIXSToolStripMenuItem.Click, SYDETIXSToolStripMenuItem1.Click
         If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
 

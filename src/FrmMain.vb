@@ -53,8 +53,7 @@ Partial Public Class FrmMain
    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
    Friend WithEvents IpAddr1 As IpAddr
 
-   Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles 端口UToolStripMenuItem.DropDownItemClicked
+   Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
        For i As Byte = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
            ' The loop stops at the first selected entry and copies its index to the port combo
            ' box.
@@ -65,14 +64,12 @@ Partial Public Class FrmMain
        Next
    End Sub
 
-   Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) _
-           Handles 端口UToolStripMenuItem.DropDownOpening
+   Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownOpening
 
-       If ToolStripSplitButton1.SelectedIndex >= 0 Then 端口UToolStripMenuItem.DropDownItems.Item(ToolStripSplitButton1.SelectedIndex).Select()
+       端口UToolStripMenuItem.DropDownItems.Item(ToolStripSplitButton1.SelectedIndex).Select()
    End Sub
 
-   Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ToolStripSplitButton1.SelectedIndexChanged
+   Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.SelectedIndexChanged
        InitValue(2) = ToolStripSplitButton1.Text
        ' Any text other than "USB" or "TCP/IP" is treated as a serial port. ComStyle is 1 for
        ' serial, 2 for USB and 3 for TCP/IP.
@@ -107,8 +104,7 @@ Partial Public Class FrmMain
 
    End Sub
 
-   Private Sub ToolStripMenuItemNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click
+   Private Sub ToolStripMenuItemNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click
        ' Baud rate applies only to the serial port. For USB and TCP/IP nothing changes.
        If InitValue(2) = "USB" Then
        Else
@@ -145,8 +141,7 @@ Partial Public Class FrmMain
 
    End Sub
 
-   Private Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles TmrMain.Tick
+   Private Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrMain.Tick
        ' The timer is stopped while HMC9000_Main polls so a slow poll cannot overlap the next
        ' tick. It is restarted only at the end, after the interval for the next tick has been
        ' chosen.
@@ -257,8 +252,7 @@ Partial Public Class FrmMain
        Help.ShowHelp(Me, FN)
    End Sub
 
-   Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click
+   Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click
        If MsgBox(Info(info_Text.确定要读取配置吗), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
            ' The read also runs in the polling loop, and WorkNum 4 starts it.
            ComCmd.RConfig = True
@@ -271,8 +265,7 @@ Partial Public Class FrmMain
        ModuleVer = CStr(RealTimeData(87))
    End Sub
 
-   Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ToolStripButton8.Click, 写入配置WToolStripMenuItem.Click
+   Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click, 写入配置WToolStripMenuItem.Click
 
 
        If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
@@ -289,13 +282,11 @@ Partial Public Class FrmMain
        End If
    End Sub
 
-   Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ToolStripButton7.Click
+   Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
        ComCheck()
    End Sub
 
-   Private Sub 中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles 中文ToolStripMenuItem.Click, 简体中文ToolStripMenuItem.Click
+   Private Sub 中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 中文ToolStripMenuItem.Click, 简体中文ToolStripMenuItem.Click
        Try
            英文ToolStripMenuItem.Checked = False
            中文ToolStripMenuItem.Checked = True
@@ -368,8 +359,7 @@ Partial Public Class FrmMain
    ''' This mirrors the Chinese handler with InitValue(1) = 1. The two handlers must be changed
    ''' together.
    ''' </summary>
-   Private Sub 英文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles 英文ToolStripMenuItem.Click, EnglishToolStripMenuItem.Click
+   Private Sub 英文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 英文ToolStripMenuItem.Click, EnglishToolStripMenuItem.Click
        Try
            英文ToolStripMenuItem.Checked = True
            中文ToolStripMenuItem.Checked = False
@@ -510,8 +500,7 @@ Partial Public Class FrmMain
    End Function
 
 
-   Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
+   Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
        ' A quick save is tried only when the stored path is longer than 5 characters and
        ' ToolStripTB4 is False. Otherwise, or if the save fails, Save As opens.
        If Len(ToolStripTextBox4.Text) > 5 And ToolStripTB4 = False Then
@@ -523,8 +512,7 @@ Partial Public Class FrmMain
        End If
    End Sub
 
-   Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles 另存为ToolStripMenuItem.Click
+   Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 另存为ToolStripMenuItem.Click
        Dim SFD As New SaveFileDialog
        Dim c As Integer = 0
        Dim x As Integer = 0
@@ -557,8 +545,7 @@ Partial Public Class FrmMain
    ''' LFlag is still False, the saved model is chosen, and the first node is selected so that fr
    ''' is set before the first TmrMain tick.
    ''' </summary>
-   Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
-           Handles MyBase.Load
+   Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
        Works()
        ComCheck()
        Panel1_With = Panel1.Width
@@ -579,8 +566,7 @@ Partial Public Class FrmMain
    ''' The settings are saved, the page is closed so that it writes back, and the links are
    ''' closed.
    ''' </summary>
-   Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
-           Handles Me.FormClosing
+   Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
        TmrMain.Stop()
        SaveConfig()
        If Not fr Is Nothing Then fr.Close()
@@ -601,8 +587,7 @@ Partial Public Class FrmMain
    ''' The current page is closed first: pages write back on FormClosed, and TreeViewEvents
    ''' changes the index globals the next page reads.
    ''' </summary>
-   Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) _
-           Handles TreeView1.AfterSelect
+   Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
        If Not fr Is Nothing Then fr.Close()
        Tag_treeview = e.Node.Tag
        TreeViewEvents(e.Node.Text)
@@ -630,20 +615,10 @@ Partial Public Class FrmMain
    End Sub
 
    ''' <summary>
-   ''' A port name typed into the box (a serial device path not in the list) is taken with Enter,
-   ''' as a choice from the list is.
-   ''' </summary>
-   Private Sub ToolStripSplitButton1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
-           Handles ToolStripSplitButton1.KeyDown
-       If e.KeyCode = Keys.Enter Then ToolStripSplitButton1_SelectedIndexChanged(sender, e)
-   End Sub
-
-   ''' <summary>
    ''' The module address box sets the Modbus slave address of the serial link (1 to 247);
    ''' other text leaves ModAddr as it was.
    ''' </summary>
-   Private Sub ToolStripTextBox3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-           Handles ToolStripTextBox3.TextChanged
+   Private Sub ToolStripTextBox3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox3.TextChanged
        If Val(ToolStripTextBox3.Text) >= 1 And Val(ToolStripTextBox3.Text) <= 247 Then
            ModAddr = Val(ToolStripTextBox3.Text)
        End If
@@ -653,8 +628,7 @@ Partial Public Class FrmMain
    ''' The Module menu switches the model (after a read from the module, or by hand) without
    ''' touching the configuration tables.
    ''' </summary>
-   Private Sub ModuleMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles HMC9000AMenuItem.Click, HMC9000SMenuItem.Click, MIO14MenuItem.Click
+   Private Sub ModuleMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HMC9000AMenuItem.Click, HMC9000SMenuItem.Click, MIO14MenuItem.Click
        HMC9000AMenuItem.Checked = sender Is HMC9000AMenuItem
        HMC9000SMenuItem.Checked = sender Is HMC9000SMenuItem
        MIO14MenuItem.Checked = sender Is MIO14MenuItem
@@ -687,8 +661,7 @@ Partial Public Class FrmMain
        End If
    End Sub
 
-   Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+   Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
        Dim OFD As New OpenFileDialog
        OFD.Filter = "config.hgm|*.hgm"
        If OFD.ShowDialog = DialogResult.OK Then OpenFile(OFD.FileName)
@@ -771,18 +744,15 @@ Partial Public Class FrmMain
        Return True
    End Function
 
-   Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles ExitToolStripMenuItem.Click
+   Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
        Close()
    End Sub
 
-   Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles AboutToolStripMenuItem.Click
+   Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
        MsgBox("SYDETIX  V" & SoftwareNumber, MsgBoxStyle.Information, Info(info_Text.关于))
    End Sub
 
-   Private Sub 操作权限ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-           Handles 操作权限ToolStripMenuItem.Click
+   Private Sub 操作权限ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 操作权限ToolStripMenuItem.Click
        InPW.ShowDialog()
    End Sub
 

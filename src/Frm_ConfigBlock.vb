@@ -162,6 +162,8 @@ Public Class Frm_ConfigBlock
             Dim words As UShort() = Table()
             For Each w In WordBoxes
                 w.Value.Value = words(w.Key)
+                ' Under Mono a typed text stays in the box when Value already holds the read word.
+                w.Value.Text = words(w.Key)
             Next
             For Each s In StringBoxes
                 s.Value(0).Text = Config_string_define_CN(s.Key)
@@ -191,7 +193,7 @@ Public Class Frm_ConfigBlock
     End Sub
 
     ''' <summary>
-    ''' Stores this page, shows a first-commit dialog as a new instance (a default instance loads
+    ''' Stores this page, shows a designer dialog as a new instance (a default instance loads
     ''' only once) and reloads this page, so closing it does not write old values over the dialog's.
     ''' </summary>
     Protected Sub ShowDialogOf(ByVal dialog As Form)
@@ -203,10 +205,6 @@ Public Class Frm_ConfigBlock
     End Sub
 
     ''' <summary>
-    ''' The buttons of the analog sensor whose 45-word slot starts at addr: its running states
-    ''' (Frm_SensorRange) and, when curve is set, its curve (Frm_curve).
-    ''' </summary>
-    ''' <summary>
     ''' An analog sensor page: the 45 Sensor_Config words of sensor Sensor_Frm_Num of the table
     ''' that starts at first, with its running-state and curve buttons.
     ''' </summary>
@@ -216,6 +214,10 @@ Public Class Frm_ConfigBlock
         AddWords(addr, 45, GetType(Sensor_Config), addr)
     End Sub
 
+    ''' <summary>
+    ''' The buttons of the analog sensor whose 45-word slot starts at addr: its running states
+    ''' (Frm_SensorRange) and, when curve is set, its curve (Frm_curve).
+    ''' </summary>
     Protected Sub AddSensorButtons(ByVal addr As Integer, ByVal curve As Boolean)
         AddButton(IIf(InitValue(1) = 0, "运行状态", "Running Status"), Sub()
                                                                        Sensor_Addr = addr

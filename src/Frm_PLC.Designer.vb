@@ -29,6 +29,7 @@ Partial Class Frm_PLC
         Me.Button1 = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.PicLine = New System.Windows.Forms.PictureBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -98,12 +99,20 @@ Partial Class Frm_PLC
         'Panel1
         '
         Me.Panel1.AutoScroll = True
+        Me.Panel1.Controls.Add(Me.PicLine)
         Me.Panel1.BackColor = System.Drawing.Color.White
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Location = New System.Drawing.Point(8, 20)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(600, 180)
         Me.Panel1.TabIndex = 0
+        '
+        'PicLine
+        '
+        Me.PicLine.BackColor = System.Drawing.Color.Blue
+        Me.PicLine.Location = New System.Drawing.Point(0, -2)
+        Me.PicLine.Name = "PicLine"
+        Me.PicLine.Size = New System.Drawing.Size(598, 2)
         '
         'Button2
         '
@@ -149,6 +158,7 @@ Partial Class Frm_PLC
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PicLine As System.Windows.Forms.PictureBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Timer1 As System.Windows.Forms.Timer

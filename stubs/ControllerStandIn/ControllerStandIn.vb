@@ -57,9 +57,8 @@ Module ControllerStandIn
         Console.WriteLine("model " & model)
 
         If serialPath <> "" Then
-            ' Opened as a plain file: Mono's SerialPort cannot open a pseudo-terminal (its modem-line
-            ' ioctl fails there); socat has already put the line in raw mode. Reading and writing use
-            ' separate streams, since one shared buffer would send read bytes back.
+            ' Opened as a plain file, so the line is put in raw mode beforehand (stty). Reading and
+            ' writing use separate streams, since one shared buffer would send read bytes back.
             Dim port As New FileStream(serialPath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
             Dim output As New FileStream(serialPath, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
             Console.WriteLine("serial " & serialPath)

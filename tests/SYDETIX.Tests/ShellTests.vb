@@ -6,68 +6,19 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Drives the main window (FrmMain's default instance, as the modules reach it) through its own
-''' handlers. Message boxes the code opens are answered OK and their texts kept in Said; other
-''' dialogs are handed once to OnDialog, then closed.
+''' handlers; ProgramState answers the dialogs they open.
 ''' </summary>
 Public Class ShellTests
     Inherits ProgramState
-    Private ReadOnly Main As FrmMain
-    Private Shared WithEvents Answerer As Timer
-    Private Shared ReadOnly Said As New List(Of String)
-    Private Shared ReadOnly Handled As New List(Of Form)
-    Private Shared OnDialog As Action(Of Form)
 
     Public Sub New()
-        If Answerer Is Nothing Then Answerer = New Timer With {.Interval = 20}
-        Answerer.Start()
-        ' Each test starts the window anew; one that other classes' polling steps reached before it
-        ' was ever shown is dropped first.
-        Global.SYDETIX.My.MyProject.Forms.FrmMain = Nothing
-        Main = Global.SYDETIX.My.MyProject.Forms.FrmMain
-        Main.Show()
-        Main.TmrMain.Stop()
-        Said.Clear()
-        Handled.Clear()
-        OnDialog = Nothing
+        Main()
     End Sub
-
-    ''' <summary>The answerer stops and the window goes (without Exit's settings save), so that
-    ''' neither touches another class's dialogs, link or message loop.</summary>
-    Public Overrides Sub Dispose()
-        Answerer.Stop()
-        Global.SYDETIX.My.MyProject.Forms.FrmMain = Nothing
-        MyBase.Dispose()
-    End Sub
-
-    Private Shared Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If Not f.Modal Then Continue For
-            Dim Text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If Text IsNot Nothing Then
-                Said.Add(Text.GetValue(f))
-                f.DialogResult = DialogResult.OK
-            ElseIf OnDialog IsNot Nothing And Not Handled.Contains(f) Then
-                Handled.Add(f)
-                ' Posted, so that a message box the answer opens finds this timer free.
-                f.BeginInvoke(OnDialog, f)
-            Else
-                f.Close()
-            End If
-        Next
-    End Sub
-
-    Private Function Run(ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(FrmMain).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Main, Args)
-    End Function
-
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     ''' <summary>Types a file name into the save dialog and presses its Save button.</summary>
     Private Shared Sub SaveAs(ByVal f As Form, ByVal FileName As String)
-        AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-        AllControls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+        All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+        All(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
     End Sub
 
     <Fact>
@@ -152,30 +103,68 @@ Public Class ShellTests
         End Try
     End Sub
 
+    ' New SYDETIXS, then New SYDETIXA: the model and the factory table, shown on the page, and an
+    ' empty PLC program.
+    <Fact>
+    Public Sub NewStartsTheModelOnTheFactoryTableAndNoPlcProgram()
+        Dim Factory As UShort = InitConfig_SYDETIX(118)
+        For Each Model In {New With {.Item = Main.SYDETIXSToolStripMenuItem, .Type = 9120}, New With {.Item = Main.HMC9000AMenuItem1, .Type = 9100}}
+            Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0).Nodes(0)
+            All(Of NumericUpDown)(Main.fr)(0).Value = Factory + 1
+            PLC_Count = 2
+            PLC_Logic_Data(1, 15) = 9
+            PLC_Function_Data(439) = 9
+            Model.Item.PerformClick()
+            Assert.Equal(Model.Type, ControlType)
+            Assert.Equal(Factory, IndataConfig_SYDETIX(118))
+            Assert.Equal(Factory, All(Of NumericUpDown)(Main.fr)(0).Value)
+            Assert.Equal(0, PLC_Count)
+            Assert.Equal(0, PLC_Logic_Data(1, 15))
+            Assert.Equal(0, PLC_Function_Data(439))
+        Next
+    End Sub
+
+    ' Read Config from its button, on a module the user had taken for an SYDETIXA: after the
+    ' confirmation the timer runs steps 4 and 5, which read the module into the page and switch to
+    ' its model.
+    <Fact>
+    Public Sub ReadConfigFromItsButtonShowsTheModuleAndItsModel()
+        Connect("--model 9120", "5700: 7" & vbLf & "us 32 = Oil pressure" & vbLf)
+        Main.TmrMain.Start()
+        WaitFor(Function() Main.ToolStripButton9.Enabled)
+        Main.HMC9000AMenuItem.PerformClick()
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0).Nodes(0)
+        Main.ToolStripButton9.PerformClick()
+        WaitFor(Function() Said.Contains(Info(info_Text.读取配置完成)))
+        Main.TmrMain.Stop()
+        Assert.Equal(7, IndataConfig_SYDETIX(118))
+        Assert.Equal(7D, All(Of NumericUpDown)(Main.fr)(0).Value)
+        Assert.Equal("Oil pressure", Config_string_define_US(32))
+        Assert.Equal("SYDETIXS", InitValue(0))
+        Assert.Equal(9120, ControlType)
+        Assert.True(Main.HMC9000SMenuItem.Checked And Not Main.HMC9000AMenuItem.Checked)
+        Assert.Equal("SYDETIXS模块", Main.ToolStripTextBox4.Text)
+        Assert.True(ToolStripTB4)
+    End Sub
+
     <Fact>
     Public Sub PortMenuAndBoxChooseTheLink()
         Main.ToolStripButton7.PerformClick()
         Dim n As Integer = Main.ToolStripSplitButton1.Items.Count
-        Try
-            ' A click with no entry highlighted leaves the choice as it was.
-            Main.端口UToolStripMenuItem.DropDownItems(n - 1).PerformClick()
-            Assert.Equal("USB", InitValue(2))
-            Main.端口UToolStripMenuItem.DropDownItems(n - 1).Select()
-            Main.端口UToolStripMenuItem.DropDownItems(n - 1).PerformClick()
-            Assert.Equal("TCP/IP", InitValue(2))
-            Assert.Equal(3, ComStyle)
-            Assert.True(Main.IpAddr1.Visible)
-            Assert.False(Main.ToolStripTextBox3.Visible)
-            ' A serial device path typed into the box is taken with Enter.
-            Main.ToolStripSplitButton1.Text = "/dev/shell-test-port"
-            Run("ToolStripSplitButton1_KeyDown", Main.ToolStripSplitButton1, New KeyEventArgs(Keys.Enter))
-            Assert.Equal("/dev/shell-test-port", InitValue(2))
-            Assert.Equal(1, ComStyle)
-            Assert.True(Main.ToolStripTextBox3.Visible)
-        Finally
-            Main.ToolStripSplitButton1.SelectedIndex = n - 2
-        End Try
+        ' An address that does not parse: OpenCom starts no connection.
+        Main.IpAddr1.IpAddress = "256.0.0.1"
+        ' A click with no entry highlighted leaves the choice as it was.
+        Main.端口UToolStripMenuItem.DropDownItems(n - 1).PerformClick()
+        Assert.Equal("USB", InitValue(2))
+        Main.端口UToolStripMenuItem.DropDownItems(n - 1).Select()
+        Main.端口UToolStripMenuItem.DropDownItems(n - 1).PerformClick()
+        Assert.Equal("TCP/IP", InitValue(2))
+        Assert.Equal(3, ComStyle)
+        Assert.True(Main.IpAddr1.Visible)
+        Assert.False(Main.ToolStripTextBox3.Visible)
+        Main.ToolStripSplitButton1.SelectedIndex = n - 2
         Assert.Equal(2, ComStyle)
+        Assert.False(Main.IpAddr1.Visible)
     End Sub
 
     <Fact>
@@ -219,7 +208,7 @@ Public Class ShellTests
         PLC_Count = 0
         PLC_Logic_Data(1, 15) = 0
         Main.HMC9000SMenuItem.PerformClick()
-        Assert.True(Run("OpenFile", FileName))
+        Assert.True(Run(Main, "OpenFile", FileName))
         Assert.Equal("SYDETIXA", InitValue(0))
         Assert.Equal(9100, ControlType)
         Assert.Equal(4321, IndataConfig_SYDETIX(8115))
@@ -235,8 +224,8 @@ Public Class ShellTests
     Public Sub OpenRejectsAMissingFileAndAForeignOne()
         Dim Foreign As String = Path.GetTempFileName()
         File.WriteAllText(Foreign, "not a configuration" & vbCrLf)
-        Assert.False(Run("OpenFile", Foreign & ".none"))
-        Assert.False(Run("OpenFile", Foreign))
+        Assert.False(Run(Main, "OpenFile", Foreign & ".none"))
+        Assert.False(Run(Main, "OpenFile", Foreign))
         Assert.Equal({Info(info_Text.文件不存在), Info(info_Text.文件类型错误)}, Said)
     End Sub
 
@@ -251,32 +240,53 @@ Public Class ShellTests
         Assert.Equal(FileName, Main.ToolStripTextBox4.Text)
         Assert.True(File.Exists(FileName))
         File.Delete(FileName)
-        Handled.Clear()
-        OnDialog = Nothing
+        Dim Asked As Boolean = False
+        OnDialog = Sub(f) Asked = True
         Main.SaveToolStripMenuItem.PerformClick()
         Assert.True(File.Exists(FileName))
-        Assert.Empty(Handled)
+        Assert.False(Asked)
     End Sub
 
     ' No printer here: the page handler is driven as a PrintDocument drives it, over the file the
     ' print command writes.
     <Fact>
-    Public Sub PrintWritesTheConfigurationAndPagesThroughIt()
+    Public Sub PrintPutsTheHeaderAndTheWholeConfigurationOnThePages()
         Main.打印PToolStripMenuItem.PerformClick()
-        Dim Lines As Integer = File.ReadAllLines(Application.StartupPath + "\PrintConfigTemp.hgm").Length
-        Dim Pages As Integer = 0
-        Dim PerPage As Integer
-        Using Page As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(Page)
-            Dim ev As PrintPageEventArgs
-            Do
+        Dim Lines() As String = File.ReadAllLines(Application.StartupPath + "\PrintConfigTemp.hgm", System.Text.Encoding.Default)
+        Dim Body As New Font("Arial", 9)
+        Dim First As Bitmap = Nothing, Last As Bitmap = Nothing
+        Dim ev As PrintPageEventArgs
+        Dim Height As Single
+        Do
+            Last = New Bitmap(850, 1100)
+            If First Is Nothing Then First = Last
+            Using g As Graphics = Graphics.FromImage(Last)
+                Height = Body.GetHeight(g)
                 ev = New PrintPageEventArgs(g, New Rectangle(50, 50, 750, 1000), New Rectangle(0, 0, 850, 1100), Nothing)
-                Run("pd_PrintPage", Nothing, ev)
-                Pages = Pages + 1
-            Loop While ev.HasMorePages
-            PerPage = 2 * CInt(1000 / New Font("Arial", 9).GetHeight(g))
-        End Using
-        Assert.Equal(-Int(-Lines / PerPage), Pages)
+                Run(Main, "pd_PrintPage", Nothing, ev)
+            End Using
+        Loop While ev.HasMorePages
+        Assert.True(Printed(First, "SYDETIXA模块配置清单", New Font("Arial", 14), 50, 10))
+        Assert.True(Printed(First, Lines(0), Body, 50, 50))
+        ' The last line stands in a row of one of the last page's two columns.
+        Dim Rows = Enumerable.Range(0, CInt(1000 / Height)).SelectMany(Function(k) {New PointF(50, 50 + k * Height), New PointF(425, 50 + k * Height)})
+        Assert.Contains(Rows, Function(p) Printed(Last, Lines.Last(), Body, p.X, p.Y))
     End Sub
+
+    ''' <summary>True when the row of Page at (X, Y) is what Text drawn there alone gives: it was
+    ''' printed there.</summary>
+    Private Shared Function Printed(ByVal Page As Bitmap, ByVal Text As String, ByVal Font As Font, ByVal X As Single, ByVal Y As Single) As Boolean
+        Using Alone As New Bitmap(Page.Width, Page.Height), g As Graphics = Graphics.FromImage(Alone)
+            g.DrawString(Text, Font, Brushes.Black, X, Y, New StringFormat())
+            Dim Right As Integer = CInt(X + g.MeasureString(Text, Font).Width)
+            For py = CInt(Y) + 1 To CInt(Y + Font.GetHeight(g)) - 2
+                For px = CInt(X) To Right
+                    If Alone.GetPixel(px, py) <> Page.GetPixel(px, py) Then Return False
+                Next
+            Next
+        End Using
+        Return True
+    End Function
 
     <Fact>
     Public Sub OperatePasswordSetsThePower()
@@ -291,7 +301,6 @@ Public Class ShellTests
         Main.操作权限ToolStripMenuItem.PerformClick()
         Assert.Equal(0, OperatePower)
         Assert.Equal({Info(info_Text.密码错误或无权操作)}, Said)
-        Handled.Clear()
         OnDialog = Sub(f)
                        DirectCast(f, InPW).TextBox1.Text = "t2"
                        DirectCast(f, InPW).Button1.PerformClick()
@@ -308,7 +317,6 @@ Public Class ShellTests
             OnDialog = Sub(f) f.Close()
             Main.ToolStripButton8.PerformClick()
             Assert.False(ComCmd.WConfig)
-            Handled.Clear()
             OnDialog = Sub(f) DirectCast(f, FrmWarning).Button1.PerformClick()
             Main.ToolStripButton8.PerformClick()
             Assert.True(ComCmd.WConfig)
