@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Net
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -55,6 +56,11 @@ Public Class ShellTests
             End If
         Next
     End Sub
+
+    Private Declare Function open Lib "libc" (ByVal Path As String, ByVal Flags As Integer) As Integer
+    Private Declare Function dup Lib "libc" (ByVal Fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (ByVal Fd As Integer, ByVal Fd2 As Integer) As Integer
+    Private Declare Function close Lib "libc" (ByVal Fd As Integer) As Integer
 
     Private Function Run(ByVal Name As String, ByVal ParamArray Args() As Object) As Object
         Return GetType(FrmMain).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Main, Args)
@@ -317,6 +323,48 @@ Public Class ShellTests
             ComCmd.WConfig = False
             WorkNum = Work
             Main.ToolStripButton8.Enabled = False
+        End Try
+    End Sub
+
+    ' Online update against the update stand-in, reached through the proxy; the program is 1.0.0.1
+    ' ("1001"). OK on a newer version hands its address to explorer.exe, here stubs/Explorer from the
+    ' test folder, put first on PATH, which prints it to the standard output it inherits: the test
+    ' host's file descriptor 1, pointed at a file while the handler runs.
+    <Fact>
+    Public Sub OnlineUpdateHandsTheNewerVersionToExplorer()
+        Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim OldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Dim OldProxy As IWebProxy = WebRequest.DefaultWebProxy
+        Dim Out As String = Path.GetTempFileName()
+        Dim Kept As Integer = dup(1)
+        Dim Fd As Integer = open(Out, 1)
+        Environment.SetEnvironmentVariable("PATH", Bin & Path.PathSeparator & OldPath)
+        dup2(Fd, 1)
+        Try
+            For Each Version In {"V1002", "V1001"}
+                Using Server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Bin, "UpdateServerStandIn.exe") & """ --port 0 --version " & Version) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Try
+                        WebRequest.DefaultWebProxy = New WebProxy("http://" & Server.StandardOutput.ReadLine().Split(" "c)(1))
+                        Main.在线更新ToolStripMenuItem.PerformClick()
+                    Finally
+                        Server.Kill()
+                    End Try
+                End Using
+            Next
+            Dim Until As Date = Now.AddSeconds(10)
+            Do While File.ReadAllText(Out) = "" And Now < Until
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.Equal("http://www.downloads.example/soft/shuomingshu/HMC9000V1002.rar" & vbLf, File.ReadAllText(Out))
+            Assert.Equal({"当前版本:V1001" & vbCrLf & "最新版本:V1002" & vbCrLf & "您确定要更新吗?",
+                          "当前版本:V1001" & vbCrLf & "您的测试软件已经是最新版本!"}, Said)
+        Finally
+            dup2(Kept, 1)
+            close(Fd)
+            close(Kept)
+            Environment.SetEnvironmentVariable("PATH", OldPath)
+            WebRequest.DefaultWebProxy = OldProxy
+            File.Delete(Out)
         End Try
     End Sub
     <Fact>
