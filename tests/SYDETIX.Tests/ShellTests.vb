@@ -278,6 +278,41 @@ Public Class ShellTests
         Assert.Equal(-Int(-Lines / PerPage), Pages)
     End Sub
 
+    ' F1 reaches Help > Contents as a key press does. Mono's Help runs the program MONO_HELP_VIEWER
+    ' names with the help file; here a script that writes down the file it was handed. The startup
+    ' folder is the test host's here, so the file itself is looked for beside SYDETIX.exe in the
+    ' test output folder.
+    <Fact>
+    Public Sub F1HandsTheViewerTheHelpFileOfTheLanguage()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "shell_help")
+        Dim Viewer As String = Path.Combine(Dir, "viewer")
+        Dim Shown As String = Path.Combine(Dir, "shown")
+        Dim Before As String = Environment.GetEnvironmentVariable("MONO_HELP_VIEWER")
+        Directory.CreateDirectory(Dir)
+        File.WriteAllText(Viewer, "#!/bin/sh" & vbLf & "printf %s ""$1"" > ""$0.tmp"" && mv ""$0.tmp"" """ & Shown & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & Viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Viewer)
+        Try
+            For Each Lang As String In {"CN", "US"}
+                If Lang = "US" Then Main.EnglishToolStripMenuItem.PerformClick()
+                File.Delete(Shown)
+                Main.TreeView1.PreProcessMessage(Message.Create(Main.TreeView1.Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero))
+                For i = 1 To 100
+                    If File.Exists(Shown) Then Exit For
+                    Threading.Thread.Sleep(50)
+                Next
+                Assert.Equal(Path.Combine(Application.StartupPath, "Help_" & Lang & ".chm"), File.ReadAllText(Shown))
+                Dim FileName As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help_" & Lang & ".chm")
+                Dim Chm As String = System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(FileName))
+                Assert.StartsWith("ITSF", Chm)
+                Assert.Contains("/Help_" & Lang & ".html", Chm)
+            Next
+        Finally
+            Main.简体中文ToolStripMenuItem.PerformClick()
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Before)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub OperatePasswordSetsThePower()
         InitValue(4) = "t1"
