@@ -294,6 +294,37 @@ Public Class ShellTests
         Return True
     End Function
 
+    ' F1 reaches Help > Contents as a key press does. Mono's Help runs the program MONO_HELP_VIEWER
+    ' names with the help file; here a script that writes down the file it was handed. The startup
+    ' folder is the test host's here, so the file itself is looked for beside SYDETIX.exe in the
+    ' test output folder.
+    <Fact>
+    Public Sub F1HandsTheViewerTheHelpFileOfTheLanguage()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "shell_help")
+        Dim Viewer As String = Path.Combine(Dir, "viewer")
+        Dim Shown As String = Path.Combine(Dir, "shown")
+        Dim Before As String = Environment.GetEnvironmentVariable("MONO_HELP_VIEWER")
+        Directory.CreateDirectory(Dir)
+        File.WriteAllText(Viewer, "#!/bin/sh" & vbLf & "printf %s ""$1"" > ""$0.tmp"" && mv ""$0.tmp"" """ & Shown & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & Viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Viewer)
+        Try
+            For Each Lang As String In {"CN", "US"}
+                If Lang = "US" Then Main.EnglishToolStripMenuItem.PerformClick()
+                File.Delete(Shown)
+                Main.TreeView1.PreProcessMessage(Message.Create(Main.TreeView1.Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero))
+                WaitFor(Function() File.Exists(Shown))
+                Assert.Equal(Path.Combine(Application.StartupPath, "Help_" & Lang & ".chm"), File.ReadAllText(Shown))
+                Dim FileName As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help_" & Lang & ".chm")
+                Dim Chm As String = System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(FileName))
+                Assert.StartsWith("ITSF", Chm)
+                Assert.Contains("/Help_" & Lang & ".html", Chm)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Before)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub OperatePasswordSetsThePower()
         InitValue(4) = "t1"
@@ -359,10 +390,7 @@ Public Class ShellTests
                     End Try
                 End Using
             Next
-            Dim Until As Date = Now.AddSeconds(10)
-            Do While File.ReadAllText(Out) = "" And Now < Until
-                Threading.Thread.Sleep(50)
-            Loop
+            WaitFor(Function() File.ReadAllText(Out) <> "")
             Assert.Equal("http://www.downloads.example/soft/shuomingshu/HMC9000V1002.rar" & vbLf, File.ReadAllText(Out))
             Assert.Equal({"当前版本:V1001" & vbCrLf & "最新版本:V1002" & vbCrLf & "您确定要更新吗?",
                           "当前版本:V1001" & vbCrLf & "您的测试软件已经是最新版本!"}, Said)
