@@ -74,39 +74,29 @@ Public Class ShellTests
     <Fact>
     Public Sub ModuleMenuSwitchesTheModelAndKeepsTheConfiguration()
         IndataConfig_SYDETIX(100) = 4321
-        Try
-            Main.HMC9000SMenuItem.PerformClick()
-            Assert.Equal(9120, ControlType)
-            Assert.Equal("SYDETIXS", InitValue(0))
-            Assert.True(Main.HMC9000SMenuItem.Checked And Not Main.HMC9000AMenuItem.Checked)
-            ' The S tree keeps all seven extension groups and holds the safety page.
-            Assert.Equal(7, Main.TreeView1.Nodes(0).Nodes(9).Nodes.Count)
-            Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0).Nodes(2).Nodes(5)
-            Assert.Equal("Frm_Engine_Safety", Main.fr.Name)
-            Main.MIO14MenuItem.PerformClick()
-            Assert.Equal(570, ControlType)
-            Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(1).Nodes(0)
-            Assert.Equal("Frm_RPU560_Data", Main.fr.Name)
-            Assert.Equal(4321, IndataConfig_SYDETIX(100))
-        Finally
-            Main.HMC9000AMenuItem.PerformClick()
-            Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0)
-        End Try
+        Main.HMC9000SMenuItem.PerformClick()
+        Assert.Equal(9120, ControlType)
+        Assert.Equal("SYDETIXS", InitValue(0))
+        Assert.True(Main.HMC9000SMenuItem.Checked And Not Main.HMC9000AMenuItem.Checked)
+        ' The S tree keeps all seven extension groups and holds the safety page.
+        Assert.Equal(7, Main.TreeView1.Nodes(0).Nodes(9).Nodes.Count)
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0).Nodes(2).Nodes(5)
+        Assert.Equal("Frm_Engine_Safety", Main.fr.Name)
+        Main.MIO14MenuItem.PerformClick()
+        Assert.Equal(570, ControlType)
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(1).Nodes(0)
+        Assert.Equal("Frm_RPU560_Data", Main.fr.Name)
+        Assert.Equal(4321, IndataConfig_SYDETIX(100))
     End Sub
 
     ' New MIO14 must set ControlType, or the next language switch rebuilds the old model's tree.
     <Fact>
     Public Sub NewMio14IsTheModelALanguageSwitchRebuilds()
         Main.HMC9000AMenuItem.PerformClick()
-        Try
-            Main.MIO14ToolStripMenuItem.PerformClick()
-            Main.EnglishToolStripMenuItem.PerformClick()
-            Assert.Equal(570, ControlType)
-            Assert.Equal({"Module", "Sensor 1", "Sensor 2"}, Main.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Finally
-            Main.中文ToolStripMenuItem.PerformClick()
-            Main.HMC9000AMenuItem1.PerformClick()
-        End Try
+        Main.MIO14ToolStripMenuItem.PerformClick()
+        Main.EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal(570, ControlType)
+        Assert.Equal({"Module", "Sensor 1", "Sensor 2"}, Main.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 
     ' New SYDETIXS, then New SYDETIXA: the model and the factory table, shown on the page, and an
@@ -176,18 +166,12 @@ Public Class ShellTests
     <Fact>
     Public Sub BaudMenuAndAddressBoxSetTheSerialLink()
         InitValue(2) = "/dev/ttyS0"
-        Try
-            Main.ToolStripMenuItem2.PerformClick()
-            Assert.Equal(4800, COM.BaudRate)
-            Assert.Equal("4800", InitValue(3))
-            Assert.True(Main.ToolStripMenuItem2.Checked And Not Main.ToolStripMenuItem3.Checked)
-            Main.ToolStripTextBox3.Text = "17"
-            Assert.Equal(17, ModAddr)
-        Finally
-            Main.ToolStripMenuItem3.PerformClick()
-            Main.ToolStripTextBox3.Text = "1"
-            InitValue(2) = "USB"
-        End Try
+        Main.ToolStripMenuItem2.PerformClick()
+        Assert.Equal(4800, COM.BaudRate)
+        Assert.Equal("4800", InitValue(3))
+        Assert.True(Main.ToolStripMenuItem2.Checked And Not Main.ToolStripMenuItem3.Checked)
+        Main.ToolStripTextBox3.Text = "17"
+        Assert.Equal(17, ModAddr)
     End Sub
 
     <Fact>
@@ -348,21 +332,14 @@ Public Class ShellTests
 
     <Fact>
     Public Sub WriteConfigStartsOnlyAfterTheWarningIsConfirmed()
-        Dim Work As Byte = WorkNum
         Main.ToolStripButton8.Enabled = True
-        Try
-            OnDialog = Sub(f) f.Close()
-            Main.ToolStripButton8.PerformClick()
-            Assert.False(ComCmd.WConfig)
-            OnDialog = Sub(f) DirectCast(f, FrmWarning).Button1.PerformClick()
-            Main.ToolStripButton8.PerformClick()
-            Assert.True(ComCmd.WConfig)
-            Assert.Equal(5, WorkNum)
-        Finally
-            ComCmd.WConfig = False
-            WorkNum = Work
-            Main.ToolStripButton8.Enabled = False
-        End Try
+        OnDialog = Sub(f) f.Close()
+        Main.ToolStripButton8.PerformClick()
+        Assert.False(ComCmd.WConfig)
+        OnDialog = Sub(f) DirectCast(f, FrmWarning).Button1.PerformClick()
+        Main.ToolStripButton8.PerformClick()
+        Assert.True(ComCmd.WConfig)
+        Assert.Equal(5, WorkNum)
     End Sub
 
     ' Online update against the update stand-in, reached through the proxy; the program is 1.0.0.1
