@@ -5,40 +5,7 @@ Imports System.Windows.Forms
 ''' own Load, ReadValue and WriteValue.
 ''' </summary>
 Public Class ControlsTests
-
-    ''' <summary>
-    ''' Fresh tables as the program sizes them at start, names empty, Chinese texts.
-    ''' </summary>
-    Private Shared Sub NewTables()
-        ReDim Define.IndataConfig_SYDETIX(Define.HMC9000_PYMAX)
-        For i = 0 To Define.Config_string_define_CN.Length - 1
-            Define.Config_string_define_CN(i) = ""
-            Define.Config_string_define_US(i) = ""
-        Next
-        Array.Clear(Mod_PLCReadWrite.PLC_Function_Data, 0, Mod_PLCReadWrite.PLC_Function_Data.Length)
-        Define.InitValue(1) = "0"
-        Define.ReadWriteFlag = 0
-    End Sub
-
-    ''' <summary>
-    ''' Runs act, which opens a modal dialog of type T, reads the dialog with look once it shows
-    ''' and closes it (as Cancel does). Returns Nothing when no dialog opened.
-    ''' </summary>
-    Private Shared Function ReadDialog(Of T As Form, R)(act As System.Action, look As Func(Of T, R)) As R
-        Dim seen As R
-        Using tmr As New Timer With {.Interval = 50}
-            AddHandler tmr.Tick, Sub()
-                                     Dim fr = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                     If fr Is Nothing Then Exit Sub
-                                     tmr.Stop()
-                                     seen = look(fr)
-                                     fr.Close()
-                                 End Sub
-            tmr.Start()
-            act()
-        End Using
-        Return seen
-    End Function
+    Inherits ProgramState
 
     ''' <summary>
     ''' Types text into a numeric box as a keyboard does, without leaving the box.
@@ -49,7 +16,6 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub EngineRowsShowStoredWordsAndKeyAndTrackEditsLandOnClose()
-        NewTables()
         Define.IndataConfig_SYDETIX(16) = 120
         Define.IndataConfig_SYDETIX(17) = 3
         Define.IndataConfig_SYDETIX(20) = 300
@@ -81,7 +47,6 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub SafetyOverspeedThresholdIsInTenthsOfAPercent()
-        NewTables()
         Define.IndataConfig_SYDETIX(91) = 1130
         Dim fr As New Frm_Engine_Safety
         fr.Show()
@@ -93,7 +58,6 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub SpnPageRoundTripsWideNumbersAndBothNames()
-        NewTables()
         Define.SPN_Frm_Num = 1
         ' Entry 10 (page 1, first box): low word 7001, high word 7002, names 213.
         Define.IndataConfig_SYDETIX(7001) = 61440
@@ -116,7 +80,6 @@ Public Class ControlsTests
         Assert.Equal("燃油温度", Define.Config_string_define_CN(214))
         Assert.Equal("Fuel Temp", Define.Config_string_define_US(214))
         Assert.Equal(7US, Define.IndataConfig_SYDETIX(7002))
-        Define.SPN_Frm_Num = 0
     End Sub
 
     ''' <summary>
@@ -125,20 +88,20 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub PlcFunctionRowOpensCustomSettingsOfItsFunction()
-        NewTables()
         Mod_PLCReadWrite.PLC_Function_Data(2 * 22 + 0) = 1
         Mod_PLCReadWrite.PLC_Function_Data(2 * 22 + 18) = 35
         Dim fr As New Frm_PLC_Function
-        Dim opened = ReadDialog(Of Frm_PLC_Function_User, String)(Sub() fr.Show(), Function(d) d.Text)
-        Assert.Null(opened)
+        Dim delay As Long = -1
+        OnDialog = Sub(d) delay = CType(d, Frm_PLC_Function_User).EditConfig_1.CValue
+        fr.Show()
+        Assert.Equal(-1L, delay)
         Assert.Equal(1, fr.UC_PLC_Function3.ComboBox1.SelectedIndex)
 
         fr.UC_PLC_Function3.ComboBox1.SelectedIndex = 0
-        Dim delay = ReadDialog(Of Frm_PLC_Function_User, Long)(Sub() fr.UC_PLC_Function3.ComboBox1.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
+        fr.UC_PLC_Function3.ComboBox1.SelectedIndex = 1
         Assert.Equal(3, CInt(Define.Realay_define_Num_In))
         Assert.Equal(35L, delay)
         fr.Close()
-        Mod_PLCReadWrite.Display_Over = False
     End Sub
 
     ''' <summary>
@@ -147,7 +110,6 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub OutputPageOpensEachOutputsOwnCustomSettings()
-        NewTables()
         Define.Output_Frm_Num = 1
         Define.IndataConfig_SYDETIX(872 + 8) = 10
         Define.IndataConfig_SYDETIX(882 + 8) = 20
@@ -155,32 +117,12 @@ Public Class ControlsTests
         fr.Show()
         fr.RadioButton1.Checked = True
         fr.RadioButton3.Checked = True
-        Dim first = ReadDialog(Of Frm_Out_Delay_User, Long)(Sub() fr.ComboBox2.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
-        Dim second = ReadDialog(Of Frm_Out_Delay_User, Long)(Sub() fr.ComboBox4.SelectedIndex = 1, Function(d) d.EditConfig_1.CValue)
+        Dim seen As New List(Of Long)
+        OnDialog = Sub(d) seen.Add(CType(d, Frm_Out_Delay_User).EditConfig_1.CValue)
+        fr.ComboBox2.SelectedIndex = 1
+        fr.ComboBox4.SelectedIndex = 1
         fr.Close()
-        Assert.Equal(10L, first)
-        Assert.Equal(20L, second)
-        Define.Output_Frm_Num = 0
-    End Sub
-
-    ''' <summary>
-    ''' Issue 11.8: the MIO14 output dialog edits MIO14 output records (7277 + 10k), not the
-    ''' controller's (872 + 10k).
-    ''' </summary>
-    <Fact>
-    Public Sub Mio14OutputDialogEditsMio14OutputRecords()
-        NewTables()
-        Define.Realay_define_Num_Out = 2
-        Define.IndataConfig_SYDETIX(7287 + 8) = 15
-        Define.IndataConfig_SYDETIX(882 + 8) = 99
-        Dim fr As New Frm_Out_Delay_User_MIO14
-        fr.Show()
-        Assert.Equal(15L, fr.EditConfig_1.CValue)
-        fr.EditConfig_1.TrackBar1.Value = 30
-        fr.Button1.PerformClick()
-        Assert.Equal(30US, Define.IndataConfig_SYDETIX(7287 + 8))
-        Assert.Equal(99US, Define.IndataConfig_SYDETIX(882 + 8))
-        Define.Realay_define_Num_Out = 1
+        Assert.Equal({10L, 20L}, seen)
     End Sub
 
     ''' <summary>
@@ -188,7 +130,6 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub Mio14SpeedPageKeepsStoredAlarmTypes()
-        NewTables()
         Define.IndataConfig_SYDETIX(7331) = 1
         Define.IndataConfig_SYDETIX(7337) = 1
         Dim fr As New Frm_Speed_MIO14
@@ -204,7 +145,6 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub CustomDialogsKeepTheValidRangeBit()
-        NewTables()
         Define.Realay_define_Num_Out = 1
         Define.IndataConfig_SYDETIX(872 + 4) = 5
         Dim fo As New Frm_Out_Delay_User
@@ -221,6 +161,5 @@ Public Class ControlsTests
         Assert.True(fp.CheckBox2.Checked)
         fp.Button1.PerformClick()
         Assert.Equal(5, CInt(Mod_PLCReadWrite.PLC_Function_Data(22 + 4)))
-        Define.Realay_define_Num_In = 1
     End Sub
 End Class

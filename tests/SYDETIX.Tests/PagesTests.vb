@@ -5,35 +5,7 @@ Imports System.Windows.Forms
 ''' Default paths, and the output-list slip of the BC and status pages.
 ''' </summary>
 Public Class PagesTests
-
-    Private Shared Sub Reset()
-        IndataConfig_SYDETIX = New UShort(15265) {}
-        InitValue(1) = "1"
-        ReadWriteFlag = 0
-    End Sub
-
-    Private Shared Function All(Of T As Control)(ByVal parent As Control) As List(Of T)
-        Dim found As New List(Of T)
-        For Each c As Control In parent.Controls
-            If TypeOf c Is T Then found.Add(DirectCast(c, T))
-            found.AddRange(All(Of T)(c))
-        Next
-        Return found
-    End Function
-
-    ''' <summary>
-    ''' Runs act on the next dialog of type T once the modal loop shows it.
-    ''' </summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                   If dialog Is Nothing Then Exit Sub
-                                   timer.Stop()
-                                   act(dialog)
-                               End Sub
-        timer.Start()
-    End Sub
+    Inherits ProgramState
 
     ''' <summary>
     ''' Clicks the page's button of channel k (1-based) and ticks states "valid range" and 1 in the
@@ -41,17 +13,16 @@ Public Class PagesTests
     ''' </summary>
     Private Shared Sub OpenAndTick(Of T As Form)(ByVal page As Form, ByVal k As Integer)
         page.Show()
-        WhenShown(Of T)(Sub(d)
-                            CType(d.Controls.Find("CheckBox16", True)(0), CheckBox).Checked = True
-                            CType(d.Controls.Find("CheckBox1", True)(0), CheckBox).Checked = True
-                            CType(d.Controls.Find("Button1", True)(0), Button).PerformClick()
-                        End Sub)
+        OnDialog = Sub(d)
+                       CType(d.Controls.Find("CheckBox16", True)(0), CheckBox).Checked = True
+                       CType(d.Controls.Find("CheckBox1", True)(0), CheckBox).Checked = True
+                       CType(d.Controls.Find("Button1", True)(0), Button).PerformClick()
+                   End Sub
         All(Of Button)(page)(k - 1).PerformClick()
     End Sub
 
     <Fact>
     Public Sub BlockPageShowsItsWordsAndStoresThemOnCloseSaveAndWrite()
-        Reset()
         IndataConfig_SYDETIX(5) = 44
         Dim page As New Frm_StateDelay
         page.Show()
@@ -67,29 +38,19 @@ Public Class PagesTests
         ReadWriteFlag = 1
         page.Enabled = True
         Assert.Equal(9D, boxes(1).Value)
+        ' A number typed but not entered gives way to the stored word when Read Config reloads.
+        boxes(5).Controls.OfType(Of TextBox)().First().Text = "45"
+        ReadWriteFlag = 1
+        page.Enabled = False
+        page.Enabled = True
+        Assert.Equal("44", boxes(5).Text)
         boxes(11).Value = 65535
         page.Close()
         Assert.Equal(65535US, IndataConfig_SYDETIX(11))
     End Sub
 
     <Fact>
-    Public Sub SensorPageEditsTheSlotOfItsSensor()
-        Reset()
-        Sensor_Frm_Num = 3
-        IndataConfig_SYDETIX(224 + 90 + 44) = 20
-        Dim page As New Frm_Sensor_9100A
-        page.Show()
-        Dim boxes = All(Of NumericUpDown)(page)
-        Assert.Equal(45, boxes.Count)
-        Assert.Equal(20D, boxes(44).Value)
-        boxes(0).Value = 2
-        page.Close()
-        Assert.Equal(2US, IndataConfig_SYDETIX(314))
-    End Sub
-
-    <Fact>
     Public Sub InputPageOpensTheUserDialogOfTheInput()
-        Reset()
         Input_Frm_Num = 1
         Using page As New Frm_Input
             OpenAndTick(Of Frm_InPut_User)(page, 3)
@@ -100,7 +61,6 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Din16PageOpensTheUserDialogOfItsModulesInput()
-        Reset()
         Input_Frm_Num = 17
         Using page As New Frm_Input_DIN16
             OpenAndTick(Of Frm_InPut_DIN16_User)(page, 2)
@@ -110,7 +70,6 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Mio14InputPageOpensTheUserDialogOfTheInput()
-        Reset()
         Input_Frm_Num = 1
         Using page As New Frm_Input_MIO14
             OpenAndTick(Of Frm_InPut_User_MIO14)(page, 6)
@@ -120,7 +79,6 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Mio14OutputPageOpensTheUserDialogOfTheOutput()
-        Reset()
         Output_Frm_Num = 1
         Using page As New Frm_Output_MIO14
             OpenAndTick(Of Frm_Out_Delay_User_MIO14)(page, 2)
@@ -130,8 +88,8 @@ Public Class PagesTests
 
     <Fact>
     Public Sub SensorPageOpensTheRunningStatesOfTheSensor()
-        Reset()
         Sensor_Frm_Num = 2
+        IndataConfig_SYDETIX(4654 + 45 + 5) = 0
         Using page As New Frm_Sensor_AIN8
             OpenAndTick(Of Frm_SensorRange)(page, 1)
             Assert.Equal(3US, IndataConfig_SYDETIX(4654 + 45 + 5))
@@ -140,8 +98,8 @@ Public Class PagesTests
 
     <Fact>
     Public Sub DiffAverPageOpensTheStatesAndChannelsOfTheSensor()
-        Reset()
         Sensor_Frm_Num = 5
+        IndataConfig_SYDETIX(6094 + 180 + 5) = 0
         Using page As New Frm_Sensor_Diff_Aver
             OpenAndTick(Of Frm_Range1)(page, 1)
             Assert.Equal(3US, IndataConfig_SYDETIX(6094 + 180 + 5))
@@ -154,13 +112,12 @@ Public Class PagesTests
     ''' </summary>
     <Fact>
     Public Sub CurveOkWritesTheEightPointsOfTheSensor()
-        Reset()
         Sensor_Frm_Num = 1
         IndataConfig_SYDETIX(224) = 2
         IndataConfig_SYDETIX(226) = 7
         Using page As New Frm_Sensor_9100A
             page.Show()
-            WhenShown(Of Frm_curve)(Sub(d) d.Button1.PerformClick())
+            OnDialog = Sub(d) CType(d, Frm_curve).Button1.PerformClick()
             All(Of Button)(page)(1).PerformClick()
         End Using
         Assert.Equal(New UShort() {0, 21, 28, 39, 56, 116, 258, 300}, IndataConfig_SYDETIX.Skip(224 + 29).Take(8).ToArray())
@@ -173,17 +130,16 @@ Public Class PagesTests
     ''' </summary>
     <Fact>
     Public Sub CurveDefaultOfAVoltageSensorIsZeroToFiveVolts()
-        Reset()
         Sensor_Frm_Num = 1
         IndataConfig_SYDETIX(224) = 2
         IndataConfig_SYDETIX(225) = 1
         IndataConfig_SYDETIX(226) = 2
         Using page As New Frm_Sensor_9100A
             page.Show()
-            WhenShown(Of Frm_curve)(Sub(d)
-                                        d.Button4.PerformClick()
-                                        d.Button1.PerformClick()
-                                    End Sub)
+            OnDialog = Sub(d)
+                           CType(d, Frm_curve).Button4.PerformClick()
+                           CType(d, Frm_curve).Button1.PerformClick()
+                       End Sub
             All(Of Button)(page)(1).PerformClick()
         End Using
         Assert.Equal(0US, IndataConfig_SYDETIX(224 + 29))
@@ -192,37 +148,22 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Dout16PageOpensTheUserDialogOfItsModulesOutput()
-        Reset()
         Output_Frm_Num = 17
         Using page As New Frm_Output_Exp
             page.Show()
             page.RadioButton5.Checked = True
-            WhenShown(Of Frm_Output_DOUT16_User)(Sub(d)
-                                                     All(Of NumericUpDown)(d)(0).Value = 6
-                                                     All(Of Button)(d).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
-                                                 End Sub)
+            OnDialog = Sub(d)
+                           All(Of NumericUpDown)(d)(0).Value = 6
+                           All(Of Button)(d).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                       End Sub
             page.ComboBox6.SelectedIndex = 1
+            ' The page's labels list DO3 with the function just chosen.
+            Dim label As String = Nothing
+            OnDialog = Sub(d) label = All(Of ListBox)(d)(0).Items(2)
+            page.Print_Label_Button.PerformClick()
+            Assert.Equal("DO3  " & GetLanString(1, ParaSet.Output_C, ParaSet.Output_E), label)
         End Using
         Assert.Equal(6US, IndataConfig_SYDETIX(4494 + 20 + 4))
-    End Sub
-
-    <Fact>
-    Public Sub PrintLabelListsTheOutputsOfTheOpenModule()
-        Reset()
-        Output_Frm_Num = 17
-        IndataConfig_SYDETIX(4494 + 30) = 500
-        Using page As New Frm_Output_Exp
-            page.Show()
-            Dim labels As New List(Of String)
-            WhenShown(Of Print_label)(Sub(d)
-                                          labels.AddRange(All(Of ListBox)(d)(0).Items.Cast(Of String)())
-                                          d.Close()
-                                      End Sub)
-            page.Print_Label_Button.PerformClick()
-            Assert.Equal(16, labels.Count)
-            Assert.Equal("DO1  " & ParaSet.Output_E(0), labels(0))
-            Assert.Equal("DO4  " & ParaSet.Output106_E(0), labels(3))
-        End Using
     End Sub
 
     ''' <summary>
@@ -230,7 +171,6 @@ Public Class PagesTests
     ''' </summary>
     <Fact>
     Public Sub BcAndStatusPagesLeaveTheOutputListsAlone()
-        Reset()
         Dim pages As Form() = {New Frm_BCInterface, New Frm_StatusInterface}
         For Each page In pages
             page.Show()

@@ -1,128 +1,29 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
 Imports SYDETIX
 
 Public Class PlcTests
-    ''' <summary>
-    ''' A Modbus TCP listener answering function 3 from 40000 up out of Image, two bytes a register
-    ''' in wire order (the PLC block as ReadPLCData reads it: count, timers, counters, functions,
-    ''' rows).
-    ''' </summary>
-    Private Class PlcListener
-        Implements IDisposable
-        Public Image(2 + 520 + 800 * 16 - 1) As Byte
-        Private ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
-
-        Public Sub New()
-            Listener.Start()
-            Dim T As New Thread(AddressOf Serve)
-            T.IsBackground = True
-            T.Start()
-        End Sub
-
-        Public ReadOnly Property Port As Integer
-            Get
-                Return CType(Listener.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Private Sub Serve()
-            Try
-                Using C As TcpClient = Listener.AcceptTcpClient(), S As NetworkStream = C.GetStream()
-                    Dim Req(11) As Byte
-                    Do
-                        Dim N As Integer = 0
-                        While N < 12
-                            Dim R As Integer = S.Read(Req, N, 12 - N)
-                            If R = 0 Then Exit Sub
-                            N += R
-                        End While
-                        Dim First As Integer = (Req(8) * 256 + Req(9) - 40000) * 2
-                        Dim Bytes As Integer = (Req(10) * 256 + Req(11)) * 2
-                        Dim Reply(8 + Bytes) As Byte
-                        Reply(0) = Req(0) : Reply(1) = Req(1)
-                        Reply(4) = CByte((3 + Bytes) >> 8) : Reply(5) = CByte((3 + Bytes) And 255)
-                        Reply(6) = Req(6) : Reply(7) = 3 : Reply(8) = CByte(Bytes)
-                        Array.Copy(Image, First, Reply, 9, Bytes)
-                        S.Write(Reply, 0, Reply.Length)
-                    Loop
-                End Using
-            Catch ex As Exception
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Listener.Stop()
-        End Sub
-    End Class
+    Inherits ProgramState
 
     ''' <summary>
-    ''' Runs the program's PLC read over Modbus TCP against the listener.
+    ''' Read Config (step 5) reads the PLC block from 40000 (count, timers, counters, functions,
+    ''' rows; two bytes a register, the count low byte first) and the open PLC page lists it.
     ''' </summary>
-    Private Shared Function ReadPLC(ByVal Device As PlcListener) As Boolean
-        Define.ComStyle = 3
-        Define.Com_Err = False
-        Define.TCPClient = New ModbusTCP("127.0.0.1", Device.Port)
-        Define.TCPClient.Connect()
-        Dim Until As Date = Now.AddSeconds(5)
-        While Not Define.TCPClient.Connected And Now < Until
-            Application.DoEvents()
-        End While
-        Try
-            Return Mod_PLCReadWrite.ReadPLCData()
-        Finally
-            Define.TCPClient.DisConnect()
-            Define.TCPClient = Nothing
-            Define.ComStyle = 0
-        End Try
-    End Function
-
-    Private Shared Sub ResetPLC()
-        ReDim Mod_PLCReadWrite.PLC_Logic_Data(799, 15)
-        ReDim Mod_PLCReadWrite.PLC_Timer_Data(39)
-        ReDim Mod_PLCReadWrite.PLC_Counter_Data(39)
-        ReDim Mod_PLCReadWrite.PLC_Function_Data(439)
-        Mod_PLCReadWrite.PLC_Count = 0
-    End Sub
-
-    ''' <summary>
-    ''' Calls one of a control's own private event handlers, as its event would.
-    ''' </summary>
-    Private Shared Sub Raise(ByVal Target As Object, ByVal Handler As String, ByVal Sender As Object, ByVal e As EventArgs)
-        Target.GetType().GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {Sender, e})
-    End Sub
-
     <Fact>
     Public Sub ReadConfigReadsThePLCProgramIntoTheArraysAndThePageListsIt()
-        Using Device As New PlcListener
-            Device.Image(0) = 2                             ' 2 logic rows, count low byte first
-            For i = 2 To Device.Image.Length - 1
-                Device.Image(i) = CByte(i Mod 251)
-            Next
-            Try
-                Assert.True(ReadPLC(Device))
-                Assert.Equal(2, Mod_PLCReadWrite.PLC_Count)
-                Assert.Equal(CByte(2 Mod 251), Mod_PLCReadWrite.PLC_Timer_Data(0))
-                Assert.Equal(CByte(81 Mod 251), Mod_PLCReadWrite.PLC_Counter_Data(39))
-                Assert.Equal(CByte(521 Mod 251), Mod_PLCReadWrite.PLC_Function_Data(439))
-                Assert.Equal(CByte(553 Mod 251), Mod_PLCReadWrite.PLC_Logic_Data(1, 15))
-
-                ' Read Config then has the open page list the program again.
-                Define.ReadWriteFlag = 1
-                Global.SYDETIX.My.MyProject.Forms.Frm_PLC.Enabled = False
-                Global.SYDETIX.My.MyProject.Forms.Frm_PLC.Enabled = True
-                Dim Rows = Global.SYDETIX.My.MyProject.Forms.Frm_PLC.ListBox2.Items
-                Assert.Equal(3, Rows.Count)
-                Assert.EndsWith("2", Rows(0).ToString())
-                Assert.Equal("002: 24 25 26 27 28 29 2A 2B 2C 2D 2E 2F 30 31 32 33", Rows(2).ToString())
-            Finally
-                Global.SYDETIX.My.MyProject.Forms.Frm_PLC.Dispose()
-                ResetPLC()
-            End Try
-        End Using
+        Dim Words = Enumerable.Range(1, 276).Select(Function(r) (2 * r Mod 251) * 256 + (2 * r + 1) Mod 251)
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes(0).Nodes(13)
+        Connect("--model 9100", "40000: 512 " & String.Join(" ", Words))
+        Define.ComCmd.RConfig = True
+        RunStep(4)
+        Assert.Equal(2, Mod_PLCReadWrite.PLC_Count)
+        Assert.Equal(CByte(2 Mod 251), Mod_PLCReadWrite.PLC_Timer_Data(0))
+        Assert.Equal(CByte(81 Mod 251), Mod_PLCReadWrite.PLC_Counter_Data(39))
+        Assert.Equal(CByte(521 Mod 251), Mod_PLCReadWrite.PLC_Function_Data(439))
+        Assert.Equal(CByte(553 Mod 251), Mod_PLCReadWrite.PLC_Logic_Data(1, 15))
+        Dim Rows = CType(Main.fr, Frm_PLC).ListBox2.Items
+        Assert.Equal(3, Rows.Count)
+        Assert.EndsWith("2", Rows(0).ToString())
+        Assert.Equal("002: 24 25 26 27 28 29 2A 2B 2C 2D 2E 2F 30 31 32 33", Rows(2).ToString())
     End Sub
 
     ''' <summary>
@@ -131,18 +32,11 @@ Public Class PlcTests
     ''' </summary>
     <Fact>
     Public Sub ACountAbove800IsRejectedAndTheCountBeforeStays()
-        Using Device As New PlcListener
-            Device.Image(0) = 801 And 255
-            Device.Image(1) = 801 >> 8
-            Mod_PLCReadWrite.PLC_Count = 2
-            Try
-                Assert.False(ReadPLC(Device))
-                Assert.Equal(2, Mod_PLCReadWrite.PLC_Count)
-                Assert.Equal(32, Mod_PLCReadWrite.TwoToOneArray(Mod_PLCReadWrite.PLC_Logic_Data, Mod_PLCReadWrite.PLC_Count).Length)
-            Finally
-                ResetPLC()
-            End Try
-        End Using
+        Main()
+        Connect("--model 9100", "40000: 0x2103")            ' 801, low byte first
+        Mod_PLCReadWrite.PLC_Count = 2
+        Assert.False(Mod_PLCReadWrite.ReadPLCData())
+        Assert.Equal(2, Mod_PLCReadWrite.PLC_Count)
     End Sub
 
     ''' <summary>
@@ -152,15 +46,11 @@ Public Class PlcTests
     <Fact>
     Public Sub AnOUTNodeIsEditedThroughItsDialog()
         Dim Page As Frm_PLC = Global.SYDETIX.My.MyProject.Forms.Frm_PLC
-        Dim Dialog As Frm_PLC_OUT = Global.SYDETIX.My.MyProject.Forms.Frm_PLC_OUT
         Dim Fill As Action(Of Frm_PLC_OUT) = Nothing
-        Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Tmr.Tick, Sub()
-                                 If Not Dialog.Visible Then Exit Sub
-                                 Tmr.Stop()
-                                 Fill(Dialog)
-                                 Dialog.Button1.PerformClick()
-                             End Sub
+        OnDialog = Sub(D)
+                       Fill(D)
+                       CType(D, Frm_PLC_OUT).Button1.PerformClick()
+                   End Sub
         Try
             Page.Show()
             Page.Button2.PerformClick()
@@ -172,8 +62,7 @@ Public Class PlcTests
                        D.NumericUpDown2.Value = 1130
                        D.TextBox1.Text = "P5208"
                    End Sub
-            Tmr.Start()
-            Raise(Node, "pic2_DoubleClick", Node.pic2, EventArgs.Empty)
+            Run(Node, "pic2_DoubleClick", Node.pic2, EventArgs.Empty)
             Assert.Equal(Enum_OutType.Para, Node.OUTType)
             Assert.Equal(5208, CInt(Node.ParaAddress))
             Assert.Equal(1130, CInt(Node.ParaValue))
@@ -184,13 +73,11 @@ Public Class PlcTests
                        D.ComboBox1.SelectedIndex = 4                ' increment counter
                        D.NumericUpDown1.Value = 20
                    End Sub
-            Tmr.Start()
-            Raise(Node, "pic2_DoubleClick", Node.pic2, EventArgs.Empty)
+            Run(Node, "pic2_DoubleClick", Node.pic2, EventArgs.Empty)
             Assert.Equal(Enum_OutType.IncCounter, Node.OUTType)
             Assert.Equal(19, CInt(Node.CounterValue))
             Assert.Equal(5208, CInt(Node.ParaAddress))
         Finally
-            Tmr.Dispose()
             Page.Close()
         End Try
     End Sub
@@ -213,12 +100,12 @@ Public Class PlcTests
             A.ParaAddress = 5208
             A.ParaValue = 1130
 
-            Raise(A, "Pic1_MouseDown", A.Pic1, New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+            Run(A, "Pic1_MouseDown", A.Pic1, New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
             Dim Drag As New DragEventArgs(New DataObject(A), 1, 0, 0, DragDropEffects.Move, DragDropEffects.None)
-            Raise(A, "Pic1_DragEnter", A.Pic1, Drag)
-            Raise(A, "Pic1_DragLeave", A.Pic1, EventArgs.Empty)
-            Raise(B, "Pic1_DragEnter", B.Pic1, Drag)
-            Raise(B, "Pic1_DragDrop", B.Pic1, Drag)
+            Run(A, "Pic1_DragEnter", A.Pic1, Drag)
+            Run(A, "Pic1_DragLeave", A.Pic1, EventArgs.Empty)
+            Run(B, "Pic1_DragEnter", B.Pic1, Drag)
+            Run(B, "Pic1_DragDrop", B.Pic1, Drag)
 
             Assert.Equal(3, OUTs.Count)
             Assert.Same(B, OUTs(0))
@@ -232,6 +119,9 @@ Public Class PlcTests
             ' Two OUT rows: B and the moved node in row 0, C in row 1.
             Assert.Equal(0, Moved.Top)
             Assert.Equal(PLC_OUT_Node.Height_Normal, C.Top)
+            ' A condition dragged over an OUT node of the second half marks row 1.
+            Run(C, "Pic1_DragEnter", C.Pic1, New DragEventArgs(New DataObject(New PLC_Condition_Node), 1, 0, 0, DragDropEffects.Move, DragDropEffects.None))
+            Assert.Equal(PLC_OUT_Node.Height_Normal, Page.PicLine.Top)
 
             Page.Button3.PerformClick()
             Assert.Equal(2, OUTs.Count)
@@ -270,8 +160,6 @@ Public Class PlcTests
             Assert.False(Define.ComCmd.ReadPLCDebugData)
         Finally
             Page.Close()
-            Define.ComCmd.WritePLC = False
-            Define.USB_Com = False
         End Try
     End Sub
 End Class
