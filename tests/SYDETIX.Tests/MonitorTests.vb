@@ -5,81 +5,13 @@ Imports System.Windows.Forms
 ''' built), reached over Modbus TCP on 127.0.0.1 through the program's own polling steps.
 ''' </summary>
 Public Class MonitorTests
-    Implements IDisposable
+    Inherits ProgramState
 
-    Private ReadOnly StandIn As Process
-    Private ReadOnly Saved() As Object
-    ''' <summary>Answers OK to the message boxes the steps show, which would otherwise wait for a click.</summary>
-    Private WithEvents Answerer As New Timer With {.Interval = 100}
-
+    ''' <summary>What step 1 leaves on a TCP link to an SYDETIXA, with the right to clear and write.</summary>
     Public Sub New()
-        Dim Dir As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until IO.Directory.Exists(IO.Path.Combine(Dir.FullName, "stubs"))
-            Dir = Dir.Parent
-        Loop
-        Dim Exe As String = IO.Path.Combine(Dir.FullName, "stubs", "ControllerStandIn", "bin", "Debug", "net48", "ControllerStandIn.exe")
-        StandIn = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ --model 9100 --tcp 0") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim Line As String
-        Do
-            Line = StandIn.StandardOutput.ReadLine()
-        Loop Until Line.StartsWith("tcp ")
-        Saved = {InitValue(1), InitValue(2), ControlType, ComStyle, OperatePower}
-        ' What Works and step 1 leave behind, on a TCP link.
-        ReDim RealTimeData(299), BitData(208), RealTimeData_SPN(80), JZSJData(29), JZSJData1(9), RealTimeData_MIO14(133)
-        ReDim ModConfig_SYDETIX(TotalConfigNum)
-        InitValue(1) = "0"
-        InitValue(2) = "TCP/IP"
-        ComStyle = 3
-        USB_Com = False
-        Com_Err = False
-        ComData_Err = False
-        ComCmd = New Cmd With {.RModeConfig = True}
+        Connect("--model 9100")
         ControlType = 9100
         OperatePower = 1
-        ' The port the stand-in took ("tcp 127.0.0.1:PORT"), so runs side by side do not meet.
-        TCPClient = New ModbusTCP("127.0.0.1", CUShort(Line.Substring(Line.LastIndexOf(":") + 1)))
-        TCPClient.Connect()
-        Dim Until As Date = Now.AddSeconds(5)
-        Do Until TCPClient.Connected Or Now > Until
-            Threading.Thread.Sleep(20)
-        Loop
-        Answerer.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
-        TCPClient.DisConnect()
-        TCPClient = Nothing
-        StandIn.Kill()
-        StandIn.WaitForExit()
-        Tag_treeview = 0
-        WorkNum = 0
-        ComCmd = New Cmd
-        InitValue(1) = Saved(0)
-        InitValue(2) = Saved(1)
-        ControlType = Saved(2)
-        ComStyle = Saved(3)
-        OperatePower = Saved(4)
-    End Sub
-
-    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-        For Each Box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-            Box.DialogResult = DialogResult.OK
-        Next
-    End Sub
-
-    ''' <summary>Writes words to the stand-in's registers with function 6, as the program writes.</summary>
-    Private Sub SetRegisters(ByVal Start As Integer, ParamArray Words() As Integer)
-        For i = 0 To Words.Length - 1
-            Assert.True(ReadWriteData(0, 6, Start + i, Words(i), False))
-        Next
-    End Sub
-
-    ''' <summary>Runs the step that a page's request (or the steady state, WorkNum 2) leads to.</summary>
-    Private Sub RunStep(ByVal From As Byte)
-        WorkNum = From
-        HMC9000_Main()
-        Assert.NotEqual(0, CInt(WorkNum))
     End Sub
 
     Private Function Shown(ByVal Page As Frm_MonitorPage, ByVal Name As String) As String
@@ -160,14 +92,15 @@ Public Class MonitorTests
         End Using
     End Sub
 
-    ' 11.16 and 11.15: every record the log read lands in a row of its own (no new-row line takes the
-    ' last one, which Export would leave out), and the English header over word 4 says oil.
+    ' J7, 11.16 and 11.15: the log read decodes each record into a row of its own (no new-row line
+    ' takes the last one, which Export would leave out), newest first, and the English header over
+    ' word 4 says oil.
     <Fact>
     Public Sub EventLogShowsEveryRecordUnderItsHeaders()
-        ' Two records of 12 words: word 4 is the oil temperature.
+        ' Two records of 12 words: word 4 is the oil temperature, words 9 and 10 the SPN.
         SetRegisters(30000, 2, 0)
-        SetRegisters(30002, &H4000, 0, 1500, 80, 71, 300, &H1801, &H205, &H1E00, 0, 0, 0)
-        SetRegisters(30014, &H4001, 0, 1400, 81, 72, 310, &H1801, &H206, &H1F00, 0, 0, 0)
+        SetRegisters(30002, &H1005, 0, 1500, 80, 71, 300, &H1801, &H205, &H1E0F, 0, 100, 3)
+        SetRegisters(30014, &H4001, 0, 1400, 81, 72, 310, &H1801, &H306, &H1F00, 0, 0, 0)
         InitValue(1) = "1"
         Dim Page As Frm_HMC9000_Event = Global.SYDETIX.My.MyProject.Forms.Frm_HMC9000_Event
         Page.Show()
@@ -178,9 +111,45 @@ Public Class MonitorTests
         Assert.Equal(2, Grid.Rows.Count)
         Assert.False(Grid.Rows(1).IsNewRow)
         Assert.Equal(2, Grid.Item(0, 1).Value)
+        Assert.Equal(Info(info_Text.警告报警事件), Grid.Item(1, 0).Value)
+        Assert.Equal({Info(info_Text.停机报警事件), "2024-01-02", "05:30:15"}, {Grid.Item(1, 1).Value, Grid.Item(3, 1).Value, Grid.Item(4, 1).Value})
+        Assert.Equal("2024-01-03", Grid.Item(3, 0).Value)
+        Assert.Equal("100", Grid.Item(10, 1).Value)
         Assert.Equal("Oil Temp.", Grid.Columns(8).HeaderText)
         Assert.Equal("71", Grid.Item(8, 1).Value)
         Page.Close()
+    End Sub
+
+    ' J8 and Export: the records read go to the CSV file under their headers; Clear empties the
+    ' controller's log, and a new read finds none.
+    <Fact>
+    Public Sub EventLogExportsItsRecordsAndClears()
+        SetRegisters(30000, 1, 0, &H1005, 0, 1500, 80, 71, 300, &H1801, &H205, &H1E0F, 0, 100, 3)
+        Dim FileName As String = IO.Path.Combine(IO.Path.GetTempPath(), "event_export.csv")
+        IO.File.Delete(FileName)
+        Dim Page As Frm_HMC9000_Event = Global.SYDETIX.My.MyProject.Forms.Frm_HMC9000_Event
+        Page.Show()
+        Page.Button1.Enabled = True
+        Page.Button1.PerformClick()
+        RunStep(WorkNum)
+        OnDialog = Sub(f)
+                       All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                       All(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+                   End Sub
+        Page.Button2.PerformClick()
+        Assert.Equal({String.Join(",", Page.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)) & ",",
+                      "1," & Info(info_Text.停机报警事件) & "," & Page.DataGridView1.Item(2, 0).Value & ",2024-01-02,05:30:15,0,1500,80,71,300,100,3,"},
+                     IO.File.ReadAllLines(FileName))
+        Page.Button3.Enabled = True
+        Page.Button3.PerformClick()
+        RunStep(WorkNum)
+        Assert.Equal(0, Page.DataGridView1.RowCount)
+        Page.Button1.PerformClick()
+        RunStep(WorkNum)
+        Assert.Empty(EventRecord)
+        Assert.Equal(0, Page.DataGridView1.RowCount)
+        Page.Close()
+        IO.File.Delete(FileName)
     End Sub
 
     ' 11.10: MIO14_JianKong word 6 is the software version and word 7 the hardware version.
@@ -191,7 +160,7 @@ Public Class MonitorTests
         RealTimeData(MIO14_JianKong.控制器硬件版本) = 22
         Using Page As New Frm_RPU560_Data
             Page.Show()
-            GetType(Frm_RPU560_Data).GetMethod("TmrDisplay_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Page, {Nothing, EventArgs.Empty})
+            Run(Page, "TmrDisplay_Tick", Nothing, EventArgs.Empty)
             Assert.Equal("V 2.2", Page.Label14.Text)
             Assert.Equal("V 1.1", Page.Label15.Text)
         End Using
