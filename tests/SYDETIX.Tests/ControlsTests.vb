@@ -7,13 +7,6 @@ Imports System.Windows.Forms
 Public Class ControlsTests
     Inherits ProgramState
 
-    ''' <summary>
-    ''' Types text into a numeric box as a keyboard does, without leaving the box.
-    ''' </summary>
-    Private Shared Sub TypeInto(box As NumericUpDown, text As String)
-        box.Controls.OfType(Of TextBox)().First().Text = text
-    End Sub
-
     <Fact>
     Public Sub EngineRowsShowStoredWordsAndKeyAndTrackEditsLandOnClose()
         Define.IndataConfig_SYDETIX(16) = 120

@@ -132,10 +132,7 @@ Public Class MonitorTests
         Page.Button1.Enabled = True
         Page.Button1.PerformClick()
         RunStep(WorkNum)
-        OnDialog = Sub(f)
-                       All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                       All(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
-                   End Sub
+        OnDialog = Sub(f) SaveAs(f, FileName)
         Page.Button2.PerformClick()
         Assert.Equal({String.Join(",", Page.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)) & ",",
                       "1," & Info(info_Text.停机报警事件) & "," & Page.DataGridView1.Item(2, 0).Value & ",2024-01-02,05:30:15,0,1500,80,71,300,100,3,"},

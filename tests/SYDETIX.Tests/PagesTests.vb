@@ -39,7 +39,7 @@ Public Class PagesTests
         page.Enabled = True
         Assert.Equal(9D, boxes(1).Value)
         ' A number typed but not entered gives way to the stored word when Read Config reloads.
-        boxes(5).Controls.OfType(Of TextBox)().First().Text = "45"
+        TypeInto(boxes(5), "45")
         ReadWriteFlag = 1
         page.Enabled = False
         page.Enabled = True

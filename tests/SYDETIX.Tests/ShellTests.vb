@@ -21,12 +21,6 @@ Public Class ShellTests
     Private Declare Function dup2 Lib "libc" (ByVal Fd As Integer, ByVal Fd2 As Integer) As Integer
     Private Declare Function close Lib "libc" (ByVal Fd As Integer) As Integer
 
-    ''' <summary>Types a file name into the save dialog and presses its Save button.</summary>
-    Private Shared Sub SaveAs(ByVal f As Form, ByVal FileName As String)
-        All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-        All(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
-    End Sub
-
     <Fact>
     Public Sub StartFillsThePortsAndOpensTheFirstPageInsideTheWindow()
         Dim Box = Main.ToolStripSplitButton1.Items.Cast(Of String).ToArray()

@@ -155,6 +155,17 @@ Public Class ProgramState
         Return Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(Target, Args)
     End Function
 
+    ''' <summary>Types Text into a numeric box as a keyboard does, without leaving the box.</summary>
+    Protected Shared Sub TypeInto(ByVal Box As NumericUpDown, ByVal Text As String)
+        Box.Controls.OfType(Of TextBox)().First().Text = Text
+    End Sub
+
+    ''' <summary>Types a file name into a save dialog and presses its Save button.</summary>
+    Protected Shared Sub SaveAs(ByVal Dialog As Form, ByVal FileName As String)
+        All(Of ComboBox)(Dialog).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+        All(Of Button)(Dialog).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+    End Sub
+
     ''' <summary>The controls of type T inside Parent, at any depth, in the order they were added.</summary>
     Protected Shared Function All(Of T As Control)(ByVal Parent As Control) As List(Of T)
         Dim Found As New List(Of T)
