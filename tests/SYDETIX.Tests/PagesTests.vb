@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The tree pages built on Frm_ConfigBlock, the first-commit dialogs they open, Frm_curve's OK and
+''' The tree pages built on Frm_ConfigBlock, the designer dialogs they open, Frm_curve's OK and
 ''' Default paths, and the output-list slip of the BC and status pages.
 ''' </summary>
 Public Class PagesTests
