@@ -826,7 +826,7 @@ Ending:
                 Application.DoEvents()
             Loop
             Tmr_Rxd.Enabled = False
-            If NowWriteZK Then
+            If NowWriteZK AndAlso DataLea_Temp \ Num3 > 0 Then
                 ' Maps the frames sent onto 30 to 100. With 1040 characters (10 frames), after
                 ' frame k (counting from 0) the bar shows 30 + 7k.
                 FrmMain.ToolStripProgressBar1.Value = CInt(30 + ((DataLea_Temp \ Num3 - DataLeng \ Num3) * 70) / (DataLea_Temp \ Num3))
@@ -1812,6 +1812,8 @@ Ending:
             Com.DropDownWidth = value
         Catch
             Com.DropDownWidth = value
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
