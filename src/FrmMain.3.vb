@@ -37,7 +37,7 @@ Partial Public Class FrmMain
     Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If MsgBox(Common.Info(ParaSet.Info_Text.确定要取消), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Common.Info(ParaSet.Info_Text.确定要取消), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             CancelFlag = 0
             Application.DoEvents()
         End If
@@ -62,7 +62,7 @@ Partial Public Class FrmMain
                     MsgBox("Doesn't upload this type of module's test soft," & vbCrLf & "and please inform vendors to add!")
                 End If
             Else
-                If (temp_Version < w_Version_Num.Substring(1, Len(w_Version_Num) - 1)) Then
+                If (Val(temp_Version) < Val(w_Version_Num.Substring(1, Len(w_Version_Num) - 1))) Then
                     If (Define.InitValue(1) = 0) Then
                         result = MsgBox("当前版本:V" + temp_Version + Chr(13) + Chr(10) + "最新版本:" + w_Version_Num + Chr(13) + Chr(10) + "您确定要更新吗?", MsgBoxStyle.OkCancel)
                     ElseIf (Define.InitValue(1) = 1) Then
@@ -94,14 +94,14 @@ Partial Public Class FrmMain
         Dim heading As String = "soft/shuomingshu/HMC9000"
         Dim objRegExp As New System.Text.RegularExpressions.Regex(pattern, RegexOptions.Multiline)
         Dim objReq As System.Net.HttpWebRequest
-        Dim objResp As System.Net.HttpWebResponse
+        Dim objResp As System.Net.HttpWebResponse = Nothing
         Dim objReader As System.IO.StreamReader
         Dim sLine As String = ""
         Try
             objReq = System.Net.WebRequest.Create(objUrl)
             objReq.Method = "GET"
-            objResp = objReq.GetResponse
             objReq.KeepAlive = False
+            objResp = objReq.GetResponse
             objReader = New StreamReader(objResp.GetResponseStream(), System.Text.Encoding.GetEncoding("GB2312"))
             Do While Not objReader.EndOfStream
                 sLine = objReader.ReadLine()
@@ -116,12 +116,15 @@ Partial Public Class FrmMain
                     sLine = ""
                 End If
             Loop
-            objResp.Close()
             NetErr = False
             Return sLine
         Catch ex As Exception
             NetErr = True
             Return sLine
+        Finally
+            If objResp IsNot Nothing Then
+                objResp.Close()
+            End If
         End Try
     End Function
 

@@ -339,7 +339,8 @@ Public Class ShellTests
     ' Online update against the update stand-in, reached through the proxy; the program is 1.0.0.1
     ' ("1001"). OK on a newer version hands its address to explorer.exe, here stubs/Explorer from the
     ' test folder, put first on PATH, which prints it to the standard output it inherits: the test
-    ' host's file descriptor 1, pointed at a file while the handler runs.
+    ' host's file descriptor 1, pointed at a file while the handler runs. V999, with fewer digits,
+    ' is older.
     <Fact>
     Public Sub OnlineUpdateHandsTheNewerVersionToExplorer()
         Dim Bin As String = AppDomain.CurrentDomain.BaseDirectory
@@ -351,7 +352,7 @@ Public Class ShellTests
         Environment.SetEnvironmentVariable("PATH", Bin & Path.PathSeparator & OldPath)
         dup2(Fd, 1)
         Try
-            For Each Version In {"V1002", "V1001"}
+            For Each Version In {"V1002", "V1001", "V999"}
                 Using Server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Bin, "UpdateServerStandIn.exe") & """ --port 0 --version " & Version) With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Try
                         WebRequest.DefaultWebProxy = New WebProxy("http://" & Server.StandardOutput.ReadLine().Split(" "c)(1))
@@ -364,7 +365,8 @@ Public Class ShellTests
             WaitFor(Function() File.ReadAllText(Out) <> "")
             Assert.Equal("http://www.downloads.example/soft/shuomingshu/HMC9000V1002.rar" & vbLf, File.ReadAllText(Out))
             Assert.Equal({"当前版本:V1001" & vbCrLf & "最新版本:V1002" & vbCrLf & "您确定要更新吗?",
-                          "当前版本:V1001" & vbCrLf & "您的测试软件已经是最新版本!"}, Said)
+                          "当前版本:V1001" & vbCrLf & "您的测试软件已经是最新版本!",
+                          "当前版本:V999" & vbCrLf & "您的测试软件已经是最新版本!"}, Said)
         Finally
             dup2(Kept, 1)
             close(Fd)
