@@ -262,6 +262,7 @@ Partial Public Class FrmMain
                 ' The title keeps the model text set above, without the version.
                 Exit Sub
         End Select
+        RemoveHandler fr.Click, AddressOf GetText
         AddHandler fr.Click, AddressOf GetText
         Label1.Text = TextStr
         ' Both branches of the first Select rewrite Text on every call, so the suffix appears only
