@@ -332,13 +332,14 @@ Public Class Frm_Output
 
     End Sub
     ''' <summary>
-    ''' CheckedChanged fires when a button is cleared as well as when it is set. This handler does
-    ''' not test Checked.
+    ''' CheckedChanged fires when a button is cleared as well as when it is set. This handler
+    ''' returns early when the button has been cleared.
     ''' </summary>
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton14.CheckedChanged, RadioButton16.CheckedChanged, RadioButton18.CheckedChanged, RadioButton22.CheckedChanged, RadioButton20.CheckedChanged, RadioButton12.CheckedChanged, RadioButton2.CheckedChanged, RadioButton28.CheckedChanged, RadioButton26.CheckedChanged, RadioButton24.CheckedChanged, RadioButton10.CheckedChanged, RadioButton8.CheckedChanged, RadioButton6.CheckedChanged, RadioButton4.CheckedChanged
 
         Dim str_num As String
         Dim myRadioButton As RadioButton = sender
+        If Not myRadioButton.Checked Then Exit Sub
         str_num = myRadioButton.Name.Substring(11)
         getContent(str_num \ 2 - 1, True)
 

@@ -99,19 +99,21 @@ Public Class ControlsTests
 
     ''' <summary>
     ''' Choosing "user-defined" for an output opens the custom settings of that output, each time
-    ''' with its own record.
+    ''' with its own record; switching an alarm output whose alarm choice is 1 to function opens none.
     ''' </summary>
     <Fact>
     Public Sub OutputPageOpensEachOutputsOwnCustomSettings()
         Define.Output_Frm_Num = 1
+        Define.IndataConfig_SYDETIX(872) = Define.OutputFlag.AlarmFlag
+        Define.IndataConfig_SYDETIX(872 + 3) = 1
         Define.IndataConfig_SYDETIX(872 + 8) = 10
         Define.IndataConfig_SYDETIX(882 + 8) = 20
         Dim fr As New Frm_Output
         fr.Show()
-        fr.RadioButton1.Checked = True
-        fr.RadioButton3.Checked = True
         Dim seen As New List(Of Long)
         OnDialog = Sub(d) seen.Add(CType(d, Frm_Out_Delay_User).EditConfig_1.CValue)
+        fr.RadioButton1.Checked = True
+        fr.RadioButton3.Checked = True
         fr.ComboBox2.SelectedIndex = 1
         fr.ComboBox4.SelectedIndex = 1
         fr.Close()
