@@ -131,11 +131,15 @@ Public Class Frm_PLC_Function_User
         Try
             ' Field offsets here must stay the same as in ReadValue, so a value saved can be read
             ' back to the same control.
-            Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 16) = Me.ComboBox1.SelectedIndex And 255
-            Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 16 + 1) = Me.ComboBox1.SelectedIndex >> 8
+            If Me.ComboBox1.SelectedIndex >= 0 Then
+                Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 16) = Me.ComboBox1.SelectedIndex And 255
+                Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 16 + 1) = Me.ComboBox1.SelectedIndex >> 8
+            End If
 
-            Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 10) = Me.ComboBox4.SelectedIndex And 255
-            Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 10 + 1) = Me.ComboBox4.SelectedIndex >> 8
+            If Me.ComboBox4.SelectedIndex >= 0 Then
+                Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 10) = Me.ComboBox4.SelectedIndex And 255
+                Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 10 + 1) = Me.ComboBox4.SelectedIndex >> 8
+            End If
 
             Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 18) = Me.EditConfig_1.CValue And 255
             Mod_PLCReadWrite.PLC_Function_Data(Input_AddrNum * 22UI + 18 + 1) = Me.EditConfig_1.CValue >> 8

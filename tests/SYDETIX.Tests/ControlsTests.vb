@@ -156,5 +156,12 @@ Public Class ControlsTests
         Assert.True(fp.CheckBox2.Checked)
         fp.Button1.PerformClick()
         Assert.Equal(5, CInt(Mod_PLCReadWrite.PLC_Function_Data(22 + 4)))
+
+        ' A stored action beyond the list fails the read; OK leaves that word as it was.
+        Mod_PLCReadWrite.PLC_Function_Data(22 + 16) = 200
+        fp = New Frm_PLC_Function_User
+        fp.Show()
+        fp.Button1.PerformClick()
+        Assert.Equal(200, CInt(Mod_PLCReadWrite.PLC_Function_Data(22 + 16)))
     End Sub
 End Class
