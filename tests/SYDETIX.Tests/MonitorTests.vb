@@ -117,6 +117,8 @@ Public Class MonitorTests
         Assert.Equal("100", Grid.Item(10, 1).Value)
         Assert.Equal("Oil Temp.", Grid.Columns(8).HeaderText)
         Assert.Equal("71", Grid.Item(8, 1).Value)
+        ' An RPU sensor's high shutdown (alarm 86) reads as one, under its English name.
+        Assert.Equal("RPU Sensor1 High Shutdown", EventLogName(1, 86 - 32))
         Page.Close()
     End Sub
 
