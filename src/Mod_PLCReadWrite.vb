@@ -368,13 +368,15 @@ LoopAgain1:
 
         ' DoEvents keeps the message loop running while waiting. The wait ends on a USB report or
         ' when Tmr_Rxd_Flag becomes True.
+        Dim Replied As Boolean = False
         While Tmr_Rxd_Flag = False
-            If ReadReport(temp) Then Exit While
+            If ReadReport(temp) Then Replied = True : Exit While
             If Tmr_Rxd_Flag Then Exit While
             System.Windows.Forms.Application.DoEvents()
         End While
 
         Tmr_Rxd.Enabled = False
+        If Not Replied OrElse temp(1) <> FunNum Then GoTo Err_Handle
 
         ' DataLeng is what remained before this frame, so 52 or fewer means the frame just sent
         ' was the last.
@@ -594,6 +596,7 @@ LoopAgain3:
             ' per chunk.
             Retry -= 1
             If Retry > 0 Then GoTo LoopAgain3
+            GoTo Err_Handle
         End If
 
         If (ByteSum_Rd > MaxByte) And FunNum <> &H1 And FunNum <> &H5 And FunNum <> &H6 Then
