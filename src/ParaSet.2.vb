@@ -291,7 +291,7 @@ Partial Module ParaSet
     ''' </summary>
     Public Output_E = {"000 Not Used", "001 User Custom", "002 Air flap", "003 Audible Alarm", "004 ECU Power", _
                         "005 ECU Stop", "006 Crank Output", "007 Fuel Output", "008 ETS Hold", "009 Reserved", _
-                        "010 Reserved", "011 Reserved", "012 Blinds Control", "013 Loss Of Speed", "014 Heater Control", _
+                        "010 Reserved", "011 Blinds Close", "012 Blinds Control", "013 Loss Of Speed", "014 Heater Control", _
                         "015 Pre-lubricate", "016 Remote Output", "017 OverRide Output", "018 Ready Go", "019 Reserved", _
                         "020 Idle/High Control", "021 High/Idle Control", "022 Pre-Supply Fuel", "023 Raise Speed", "024 Drop Speed", _
                         "025 Common Alarm", "026 Common Shutdown", "027 Common Warn", "028 Common Alarm", "029 Common Unload", _
@@ -460,8 +460,8 @@ Partial Module ParaSet
     ''' </summary>
     Public ECUSensor_E = {"00 No Used", "01 Lub. Oil Press.", "02 Coolant Temp.", "03 Engine Oil Temp.", "04 Coolant Level", _
                         "05 Engine Oil Temp.", "06 Coolant Pressure", "07 Fuel Pressure", "08 Fuel Temp.", "09 Inlet Temp.", _
-                        "10 Outlet Temp.", "11 Turbine Pressure", "12 Fuel Comsumption", "13 Total Fuel Comsump.", "14 Right Exhaust Temp.", _
-                        "15 Left Exhaust Temp.", "16 Low Cooling Water Temp.", "17 Low Cooling Water Press.", "18 Load Rate", "19 ECU Temp.", _
+                        "10 Outlet Temp.", "11 Turbine Pressure", "12 Fuel Comsumption", "13 Total Fuel Comsump.", "14 Left Exhaust Temp.", _
+                        "15 Right Exhaust Temp.", "16 Low Cooling Water Temp.", "17 Low Cooling Water Press.", "18 Load Rate", "19 ECU Temp.", _
                         "20 Sea Water Pressure", "21 Torque Percentage", "22 Reserved", "23 Reserved", "24 Reserved", "25 Reserved", _
                         "26 Reserved", "27 Reserved", "28 Reserved", "29 Reserved"}
     ''' <summary>
@@ -609,7 +609,7 @@ Partial Module ParaSet
     ''' <summary>
     ''' This list has the same 16 positions as Percentage_C.
     ''' </summary>
-    Public Percentage_E = {"0 Not Used", "1 4-20mA", "2 Custom Res Curve", "3 SGD", "4 SGH", _
+    Public Percentage_E = {"0 Not Used", "1 Reserved", "2 Custom Res Curve", "3 SGD", "4 SGH", _
                         "5 Reserved", "6 Reserved", "7 Reserved", "8 Reserved", "9 Reserved", _
                         "10 Reserved", "11 Reserved", "12 4-20mA", "13 Reserved", "14 Reserved", _
                         "15 Reserved"}
