@@ -212,6 +212,7 @@ End Module
                 ' ConnectCallback clears it.
                 AsynConnecting = True
                 tcpAsyCl.BeginConnect(iep, New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
+                Return True
             Catch e As Exception
                 _connected = False
                 Return False
@@ -305,7 +306,12 @@ End Module
 
                     tcpSyncClBuffer = New Byte(ReadByteLen - 1) {}
 
-                    tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+                    Dim got As Integer = 0
+                    While got < tcpSyncClBuffer.Length
+                        Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+                        If n = 0 Then Throw New SocketException(CInt(SocketError.ConnectionReset))
+                        got += n
+                    End While
                     inData = New Byte(DataByteLen - 1) {}
 
                     Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
@@ -364,6 +370,7 @@ End Module
                     ' A send or receive error triggers a reconnect only if the socket has actually
                     ' dropped.
                     If tcpAsyCl.Connected = False Then
+                        tcpAsyCl.Close()
                         Connect()
 
                     End If
@@ -373,14 +380,22 @@ End Module
 
         End Sub
         Private Sub OnSend(ByVal result As IAsyncResult)
-            If result.IsCompleted = False Then
+            Try
+                tcpAsyCl.EndSend(result)
+            Catch e As Exception
                 CallReturnInfo(&HFF, &HFF, TCPClient1.InfoNum.Err_SendFail)
 
-            End If
+            End Try
         End Sub
         Private Sub OnReceive(ByVal result As IAsyncResult)
+            Dim received As Integer = 0
+            Try
+                received = CType(result.AsyncState, Socket).EndReceive(result)
+            Catch e As Exception
+                received = 0
+            End Try
 
-            If result.IsCompleted = False Then
+            If received = 0 Then
 
                 ReadSuccess = False
                 CallReturnInfo(&HFF, &HFF, TCPClient1.InfoNum.Err_ReadFail)
