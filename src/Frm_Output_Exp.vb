@@ -152,9 +152,9 @@ Public Class Frm_Output_Exp
                 combs3(index).SelectedIndex = IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 2)
                 If IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = 500 Then
                     RBS2(index).Checked = True
-                    ' Setting Checked also fires CheckedChanged on the unchecked partner, and
-                    ' neither handler tests Checked. This explicit call makes the last getContent
-                    ' match the chosen mode.
+                    ' Setting Checked also fires CheckedChanged on the unchecked partner, and the
+                    ' function handler does not test Checked. This explicit call makes the last
+                    ' getContent match the chosen mode.
                     RadioButton2_CheckedChanged(RBS2(index))
                 Else
                     RBS1(index).Checked = True
@@ -287,6 +287,7 @@ Public Class Frm_Output_Exp
 RadioButton18.CheckedChanged, RadioButton20.CheckedChanged, RadioButton22.CheckedChanged, RadioButton24.CheckedChanged, RadioButton26.CheckedChanged, RadioButton28.CheckedChanged, RadioButton30.CheckedChanged, RadioButton32.CheckedChanged
 
         Dim RadioButton_child As System.Windows.Forms.RadioButton = CType(sender, System.Windows.Forms.RadioButton)
+        If Not RadioButton_child.Checked Then Exit Sub
         num = RadioButton_child.Name.Substring(11)
         getContent(num \ 2 - 1, True)
 

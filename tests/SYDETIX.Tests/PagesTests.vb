@@ -149,9 +149,16 @@ Public Class PagesTests
     <Fact>
     Public Sub Dout16PageOpensTheUserDialogOfItsModulesOutput()
         Output_Frm_Num = 17
+        ' DO3 is stored as an alarm output whose alarm choice is 1: switching it to function opens
+        ' no dialog.
+        IndataConfig_SYDETIX(4494 + 20) = 500
+        IndataConfig_SYDETIX(4494 + 20 + 3) = 1
         Using page As New Frm_Output_Exp
             page.Show()
+            Dim opened As Integer = 0
+            OnDialog = Sub(d) opened += 1
             page.RadioButton5.Checked = True
+            Assert.Equal(0, opened)
             OnDialog = Sub(d)
                            All(Of NumericUpDown)(d)(0).Value = 6
                            All(Of Button)(d).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
