@@ -294,7 +294,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HMC9000ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HMC9000AMenuItem1.Click, HMC9000AMenuItem2.Click
-        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
             Dim x As String
@@ -331,7 +331,7 @@ Partial Public Class FrmMain
         End If
     End Sub
     Private Sub MIO14ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIO14ToolStripMenuItem.Click, MIO14ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
             Dim menuItem As ToolStripMenuItem = sender
 
@@ -449,7 +449,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub SYDETIXSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SYDETIXSToolStripMenuItem.Click, SYDETIXSToolStripMenuItem1.Click
-        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Common.Info(ParaSet.Info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(ParaSet.Info_Text.警告)) = MsgBoxResult.Ok Then
             Dim mpname As String = ""
 
             Dim menuItem As ToolStripMenuItem = sender
