@@ -462,6 +462,7 @@ Re4:
             If Not ResetFlag Then
                 ReadTimes -= 1
                 If ReadTimes > 0 Then GoTo Re4
+                Exit Do
             End If
             ' Functions 1, 5 and 6 always end after one frame; other codes continue while words
             ' remain.
@@ -707,6 +708,7 @@ Re4:
             If Not ResetFlag Then
                 ReadTimes -= 1
                 If ReadTimes > 0 Then GoTo Re4
+                Exit Do
             End If
             If DataLeng <= Num3 Or FunNum = 1 Or FunNum = 5 Or FunNum = 6 Then Exit Do
             RunTmr += Num3
