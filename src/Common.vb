@@ -820,14 +820,15 @@ Ending:
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 300
             Tmr_Rxd.Enabled = True
-            ' The reply, or its absence after 300 ms, does not change the result; success means
-            ' every frame was sent. Only a failed WriteReport or Com_Err gives False.
+            ' Each frame needs a reply with its function code within 300 ms.
+            Dim Replied As Boolean = False
             Do Until Tmr_Rxd_Flag
-                If USB_HID.ReadReport(XyBuf) Then Exit Do
+                If USB_HID.ReadReport(XyBuf) Then Replied = True : Exit Do
                 If Tmr_Rxd_Flag Then Exit Do
                 Application.DoEvents()
             Loop
             Tmr_Rxd.Enabled = False
+            If Not Replied OrElse XyBuf(1) <> FunNum Then GoTo Ending
             If NowWriteZK AndAlso DataLea_Temp \ Num3 > 0 Then
                 ' Maps the frames sent onto 30 to 100. With 1040 characters (10 frames), after
                 ' frame k (counting from 0) the bar shows 30 + 7k.
