@@ -462,6 +462,7 @@ Re4:
             If Not ResetFlag Then
                 ReadTimes -= 1
                 If ReadTimes > 0 Then GoTo Re4
+                Exit Do
             End If
             ' Functions 1, 5 and 6 always end after one frame; other codes continue while words
             ' remain.
@@ -707,6 +708,7 @@ Re4:
             If Not ResetFlag Then
                 ReadTimes -= 1
                 If ReadTimes > 0 Then GoTo Re4
+                Exit Do
             End If
             If DataLeng <= Num3 Or FunNum = 1 Or FunNum = 5 Or FunNum = 6 Then Exit Do
             RunTmr += Num3
@@ -818,15 +820,16 @@ Ending:
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 300
             Tmr_Rxd.Enabled = True
-            ' The reply, or its absence after 300 ms, does not change the result; success means
-            ' every frame was sent. Only a failed WriteReport or Com_Err gives False.
+            ' Each frame needs a reply with its function code within 300 ms.
+            Dim Replied As Boolean = False
             Do Until Tmr_Rxd_Flag
-                If USB_HID.ReadReport(XyBuf) Then Exit Do
+                If USB_HID.ReadReport(XyBuf) Then Replied = True : Exit Do
                 If Tmr_Rxd_Flag Then Exit Do
                 Application.DoEvents()
             Loop
             Tmr_Rxd.Enabled = False
-            If NowWriteZK Then
+            If Not Replied OrElse XyBuf(1) <> FunNum Then GoTo Ending
+            If NowWriteZK AndAlso DataLea_Temp \ Num3 > 0 Then
                 ' Maps the frames sent onto 30 to 100. With 1040 characters (10 frames), after
                 ' frame k (counting from 0) the bar shows 30 + 7k.
                 FrmMain.ToolStripProgressBar1.Value = CInt(30 + ((DataLea_Temp \ Num3 - DataLeng \ Num3) * 70) / (DataLea_Temp \ Num3))
@@ -1812,6 +1815,8 @@ Ending:
             Com.DropDownWidth = value
         Catch
             Com.DropDownWidth = value
+        Finally
+            g.Dispose()
         End Try
     End Sub
 
