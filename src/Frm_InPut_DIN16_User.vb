@@ -3,7 +3,7 @@ Public Class Frm_InPut_DIN16_User
     Dim Input_AddrNum As UInt32 '当前配置的序号Input1----Input8
     Dim StrAddr_Input As Integer = 0
 
-    Private Sub Frm_Out_Delay_User_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_InPut_DIN16_User_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' A flag of 1 reloads the fields and a flag of 2 stores them. The flag is then reset to 0,
         ' so each request runs only once.
         If Define.ReadWriteFlag = 1 Then
@@ -13,10 +13,10 @@ Public Class Frm_InPut_DIN16_User
         End If
         Define.ReadWriteFlag = 0
     End Sub
-    Private Sub Frm_Out_Delay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_InPut_DIN16_User_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
-		Private Sub Frm_Out_Delay_Com_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+		Private Sub Frm_InPut_DIN16_User_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 			'动作的下拉框
 			Common.AddComboItem(Me.ComboBox1, ParaSet.Action_C, ParaSet.Action_E)
 			Common.AddComboItem(Me.ComboBox4, ParaSet.GearBoxState_C, ParaSet.GearBoxState_E)

@@ -8,7 +8,7 @@ Public Class Frm_InPut_User
     ''' stores them. Resetting it to 0 makes later Enabled toggles do nothing until the flag is set
     ''' again.
     ''' </summary>
-    Private Sub Frm_Out_Delay_User_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_InPut_User_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf ReadWriteFlag = 2 Then
@@ -17,11 +17,11 @@ Public Class Frm_InPut_User
         ReadWriteFlag = 0  '去除读取标志方式
     End Sub
 
-    Private Sub Frm_Out_Delay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_InPut_User_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 
-    Private Sub Frm_Out_Delay_Com_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Frm_InPut_User_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The lists must be filled before ReadValue sets SelectedIndex. A stored index outside a
         ' list throws and ends up in the read error message.
         AddComboItem(ComboBox1, Action_C, Action_E)

@@ -13,7 +13,7 @@ Public Class Frm_InPut_User_MIO14
 
     End Sub
 
-    Private Sub Frm_Out_Delay_User_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_InPut_User_MIO14_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' ReadWriteFlag picks the action: 1 reloads from the table and 2 stores the dialog. It is
         ' reset to 0 so the next Enabled change does nothing.
         If ReadWriteFlag = 1 Then
@@ -24,14 +24,14 @@ Public Class Frm_InPut_User_MIO14
         ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Out_Delay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_InPut_User_MIO14_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
     ''' <summary>
     ''' Linguister must run before ReadValue because it sets Input_Addr. The combo lists must be
     ''' filled first, or setting SelectedIndex fails.
     ''' </summary>
-    Private Sub Frm_Out_Delay_Com_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_InPut_User_MIO14_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddComboItem(ComboBox1, ParaSet.Action_C, ParaSet.Action_E)
         AddComboItem(ComboBox4, ParaSet.GearBoxState_C, ParaSet.GearBoxState_E)
         Linguister()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 
 Public Class Frm_M01
-    Private Sub Frm_Engine_Speed_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_M01_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' 1 reloads from the shared configuration and 2 saves to it. Any other value is only
         ' cleared.
         If Define.ReadWriteFlag = 1 Then
@@ -15,12 +15,12 @@ Public Class Frm_M01
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Engine_Speed_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_M01_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing also saves, so edits are kept without an explicit save request.
         WriteValue()
     End Sub
 
-    Private Sub Frm_Engine_Speed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_M01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The combo items must exist before ReadValue sets SelectedIndex.
         COMMON.AddComboItem(Me.ComboBox1, ParaSet.DiffAver_C, ParaSet.DiffAver_E)

@@ -17,14 +17,14 @@ Public Class Frm_Out_Delay_User
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Out_Delay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Out_Delay_User_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     ''' <summary>
     ''' The gearbox items must be added before ReadValue, because ReadValue sets SelectedIndex.
     ''' Linguister must also run first, because it computes Output_Addr.
     ''' </summary>
-    Private Sub Frm_Out_Delay_Com_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Out_Delay_User_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Common.AddComboItem(ComboBox4, ParaSet.GearBoxState_C, ParaSet.GearBoxState_E)
         Linguister()
         ReadValue()

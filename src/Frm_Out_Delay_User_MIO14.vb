@@ -3,7 +3,7 @@ Public Class Frm_Out_Delay_User_MIO14
     Dim Output_Addr1 As UInteger
     Dim StrAddr_Output As Integer = 0
 
-    Private Sub Frm_Out_Delay_User_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Out_Delay_User_MIO14_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
 
         ' Flag 1 reloads from the buffer and flag 2 saves to it. The flag is then reset to 0, so
         ' later Enabled changes do nothing until it is set again.
@@ -15,11 +15,11 @@ Public Class Frm_Out_Delay_User_MIO14
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Out_Delay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Out_Delay_User_MIO14_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
 
-    Private Sub Frm_Out_Delay_Com_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Out_Delay_User_MIO14_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Common.AddComboItem(ComboBox4, SYDETIX.ParaSet.GearBoxState_C, SYDETIX.ParaSet.GearBoxState_E)
         Call Linguister()
         ' Must follow Linguister, which sets Output_Addr and Output_Addr1. It must also follow

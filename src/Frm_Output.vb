@@ -28,7 +28,7 @@ Public Class Frm_Output
     Private RBS1() As RadioButton
     Private RBS2() As RadioButton
 
-    Private Sub Frm_Out_Relay_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Output_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
 
         ' ReadWriteFlag is set elsewhere. The read or write runs on the next Enabled change.
         If Define.ReadWriteFlag = Define.ComFunctionCode.ReadOutput Then
@@ -42,14 +42,14 @@ Public Class Frm_Output
 
     End Sub
 
-    Private Sub Frm_Out_Relay_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Output_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' Closing always copies the screen back into the config table.
         WriteValue()
 
     End Sub
 
-    Private Sub Frm_Out_Relay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Output_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
             Define.Display_Str = False
 

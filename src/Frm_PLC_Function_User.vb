@@ -2,7 +2,7 @@ Public Class Frm_PLC_Function_User
     Dim Input_Addr As UInteger
     Dim Input_AddrNum As UInteger
     Dim StrAddr_Input As Integer = 0
-    Private Sub Frm_Out_Delay_Com_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_PLC_Function_User_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Combo items must be filled before ReadValue sets SelectedIndex, or any stored value
         ' above -1 falls outside the list.
         Common.AddComboItem(Me.ComboBox1, ParaSet.Action_C, ParaSet.Action_E)  '有效动作

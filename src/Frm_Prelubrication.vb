@@ -5,7 +5,7 @@ Public Class Frm_Prelubrication
     ''' from or saves to the table. The flag is then reset, so the next toggle does nothing unless a
     ''' new request is set.
     ''' </summary>
-    Private Sub Frm_Engine_Speed_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Prelubrication_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag = Define.READ_WRITE_FLAG.READ_CONFIG_DATA Then
             ReadValue()
         ElseIf Define.ReadWriteFlag = Define.READ_WRITE_FLAG.WRITE_CONFIG_DATA Then
@@ -14,12 +14,12 @@ Public Class Frm_Prelubrication
         Define.ReadWriteFlag = Define.READ_WRITE_FLAG.NONE_STATUS
     End Sub
 
-    Private Sub Frm_Engine_Speed_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Prelubrication_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing always writes the controls back into the table, even when nothing was changed.
         WriteValue()
     End Sub
 
-    Private Sub Frm_Engine_Speed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Prelubrication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The feedback types must be added before ReadValue, because slot 211 becomes
         ' SelectedIndex and needs to be a valid item index.
         Common.AddComboItem(ComboBox1, ParaSet.FeedbackType_C, ParaSet.FeedbackType_E)

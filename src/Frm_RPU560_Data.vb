@@ -61,12 +61,12 @@ Public Class Frm_RPU560_Data
         End If
     End Sub
 
-    Private Sub Frm_MIO14_Data_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm_RPU560_Data_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Stops ticks from updating controls while the form closes.
         TmrDisplay.Enabled = False
     End Sub
 
-    Private Sub Frm_MIO14_Data_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_RPU560_Data_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TmrDisplay.Enabled = True
         Linguister()
     End Sub

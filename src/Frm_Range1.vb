@@ -4,7 +4,7 @@ Public Class Frm_Range1
     ''' value does nothing. It is reset to 0 so that the next Enabled change does not repeat the
     ''' request.
     ''' </summary>
-    Private Sub Frm_SensorRange_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Range1_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf Define.ReadWriteFlag = 2 Then
@@ -13,7 +13,7 @@ Public Class Frm_Range1
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_SensorRange_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Range1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
 
@@ -21,7 +21,7 @@ Public Class Frm_Range1
     ''' The combo boxes must be filled before ReadValue, because setting SelectedIndex on an empty
     ''' list throws.
     ''' </summary>
-    Private Sub Frm_SensorRange_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Range1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AddComboItem(ComboBox1, ParaSet.DiffAver_C, ParaSet.DiffAver_E)
         AddComboItem(ComboBox2, ParaSet.DiffAver_C, ParaSet.DiffAver_E)
         AddComboItem(ComboBox3, ParaSet.DiffAver_C, ParaSet.DiffAver_E)

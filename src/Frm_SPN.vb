@@ -13,7 +13,7 @@ Public Class Frm_SPN
     ''' The main window toggles Enabled to request a load (flag 1) or a save (flag 2). The flag is
     ''' then cleared, so later toggles do nothing.
     ''' </summary>
-    Private Sub Frm_Engine_Speed_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_SPN_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf Define.ReadWriteFlag = 2 Then
@@ -22,11 +22,11 @@ Public Class Frm_SPN
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Engine_Speed_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_SPN_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_Engine_Speed_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_SPN_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Array order fixes each control's buffer slot. The array must exist before ReadValue
         ' runs.
         SPN1 = New SPNSettings() {SpnSettings1, SpnSettings2, SpnSettings3, SpnSettings4, SpnSettings5, SpnSettings6, SpnSettings7, SpnSettings8, SpnSettings9, SpnSettings10}

@@ -5,7 +5,7 @@ Public Class Frm_Sensor_Enable
     ''' the checkbox, 2 stores it. The flag is then cleared, so each request runs once and any other
     ''' value does nothing.
     ''' </summary>
-    Private Sub Frm_Sensor1_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Sensor_Enable_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf Define.ReadWriteFlag = 2 Then
@@ -16,7 +16,7 @@ Public Class Frm_Sensor_Enable
     ''' <summary>
     ''' Closing always writes back, even when nothing changed.
     ''' </summary>
-    Private Sub Frm_Sensor1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Sensor_Enable_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
     Private Sub Frm_Sensor1_FormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

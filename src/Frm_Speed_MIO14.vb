@@ -1,5 +1,5 @@
 Public Class Frm_Speed_MIO14
-    Private Sub Frm_Engine_Speed_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Speed_MIO14_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' ReadWriteFlag selects the action: 1 reloads from IndataConfig_SYDETIX, 2 saves to it,
         ' and any other value does nothing.
         If ReadWriteFlag = 1 Then
@@ -10,11 +10,11 @@ Public Class Frm_Speed_MIO14
         ' The flag is cleared, so a later Enabled toggle does nothing until the flag is set again.
         ReadWriteFlag = 0
     End Sub
-    Private Sub Frm_Engine_Speed_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Speed_MIO14_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
         ' Closing the form saves the current edits.
         WriteValue()
     End Sub
-    Private Sub Frm_Engine_Speed_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Speed_MIO14_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' The combo lists must be filled before ReadValue sets SelectedIndex, or the index would
         ' be out of range and loading would stop.
         Common.AddComboItem(ComboBox1, SensorAlarmType_C, SensorAlarmType_E)
