@@ -1698,21 +1698,21 @@ Ending:
     '设置输出
     Public Function Get_Output_String(ByVal Config_I0_Num As UInt16, ByVal Data_Num As UInt16, Optional ByVal Dis_str As Boolean = True) As String
         If InitValue(1) = 0 Then
-            If ModConfig_SYDETIX(Config_I0_Num) = 1 And Len(Config_string_define_CN(Data_Num)) <> 0 And Dis_str Then
+            If ModConfig_SYDETIX(Config_I0_Num) = OutputFlag.FunctionFlag And Len(Config_string_define_CN(Data_Num)) <> 0 And Dis_str Then
                 Return Config_string_define_CN(Data_Num)
             Else
                 ' Config value 500 takes its text from the word three further on, looked up in the
                 ' Output106 tables.
-                If ModConfig_SYDETIX(Config_I0_Num) = 500 Then Return GetLanString(ModConfig_SYDETIX(Config_I0_Num + 3), ParaSet.Output106_C, ParaSet.Output106_E)
+                If ModConfig_SYDETIX(Config_I0_Num) = OutputFlag.AlarmFlag Then Return GetLanString(ModConfig_SYDETIX(Config_I0_Num + 3), ParaSet.Output106_C, ParaSet.Output106_E)
                 Return GetLanString(ModConfig_SYDETIX(Config_I0_Num), ParaSet.Output_C, ParaSet.Output_E)
 
 
             End If
         Else
-            If ModConfig_SYDETIX(Config_I0_Num) = 1 And Len(Config_string_define_US(Data_Num)) <> 0 And Dis_str Then
+            If ModConfig_SYDETIX(Config_I0_Num) = OutputFlag.FunctionFlag And Len(Config_string_define_US(Data_Num)) <> 0 And Dis_str Then
                 Return Config_string_define_US(Data_Num)
             Else
-                If ModConfig_SYDETIX(Config_I0_Num) = 500 Then Return GetLanString(ModConfig_SYDETIX(Config_I0_Num + 3), ParaSet.Output106_C, ParaSet.Output106_E)
+                If ModConfig_SYDETIX(Config_I0_Num) = OutputFlag.AlarmFlag Then Return GetLanString(ModConfig_SYDETIX(Config_I0_Num + 3), ParaSet.Output106_C, ParaSet.Output106_E)
                 Return GetLanString(ModConfig_SYDETIX(Config_I0_Num), ParaSet.Output_C, ParaSet.Output_E)
 
             End If

@@ -131,7 +131,7 @@ Public Class Frm_BCInterface
                 ' Slot +1 doubles as the mode flag: 500 means alarm mode, and any other value is
                 ' the function-mode output index. Each row i uses slots 7987+4i to 7990+4i, so row
                 ' 2 uses 7995 to 7998 and rows never overlap.
-                If Define.IndataConfig_SYDETIX(7986 + 4 * i + 1) = 500 Then
+                If Define.IndataConfig_SYDETIX(7986 + 4 * i + 1) = Define.OutputFlag.AlarmFlag Then
                     RBS1(i).Checked = True
                     ' This is called directly after setting Checked. If the button was already
                     ' checked, no CheckedChanged event fires. Calling it last also leaves the row
@@ -154,7 +154,7 @@ Public Class Frm_BCInterface
                 Define.IndataConfig_SYDETIX(7986 + 4 * i + 2) = combs1(i).SelectedIndex
                 Define.IndataConfig_SYDETIX(7986 + 4 * i + 3) = combs3(i).SelectedIndex
                 If RBS1(i).Checked Then
-                    Define.IndataConfig_SYDETIX(7986 + 4 * i + 1) = 500
+                    Define.IndataConfig_SYDETIX(7986 + 4 * i + 1) = Define.OutputFlag.AlarmFlag
                     ' In function mode slot +4 is not written, so the last alarm output survives a
                     ' switch to function mode and back.
                     Define.IndataConfig_SYDETIX(7986 + 4 * i + 4) = combs2(i).SelectedIndex
@@ -222,7 +222,7 @@ Public Class Frm_BCInterface
             AddComboItem(combs2(index), Output_BC_C, Output_BC_E)
             ' Slot +1 still holds the alarm flag when switching from alarm to function mode, so
             ' the first output is selected instead.
-            If Define.IndataConfig_SYDETIX(7986 + 4 * index + 1) = 500 Then
+            If Define.IndataConfig_SYDETIX(7986 + 4 * index + 1) = Define.OutputFlag.AlarmFlag Then
                 combs2(index).SelectedIndex = 0
             Else
                 combs2(index).SelectedIndex = Define.IndataConfig_SYDETIX(7986 + 4 * index + 1)

@@ -150,7 +150,7 @@ Public Class Frm_Output_Exp
                 ' 4357.
                 combs2(index).SelectedIndex = IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 1)
                 combs3(index).SelectedIndex = IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 2)
-                If IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = 500 Then
+                If IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = OutputFlag.AlarmFlag Then
                     RBS2(index).Checked = True
                     ' Setting Checked also fires CheckedChanged on the unchecked partner, and the
                     ' function handler does not test Checked. This explicit call makes the last
@@ -178,7 +178,7 @@ Public Class Frm_Output_Exp
                 IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 2) = combs3(index).SelectedIndex
 
                 If RBS2(index).Checked = True Then
-                    IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = 500
+                    IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = OutputFlag.AlarmFlag
                     ' Slot +3 is written only in alarm mode. Switching to function keeps the last
                     ' alarm choice for when alarm is chosen again.
                     IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 3) = combs1(index).SelectedIndex
@@ -316,7 +316,7 @@ RadioButton17.CheckedChanged, RadioButton19.CheckedChanged, RadioButton21.Checke
             AddComboItem(combs1(index), Output_C, Output_E)
             ' If the stored value is the alarm marker 500, there is no function choice yet, so the
             ' first item is used.
-            If IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = 500 Then
+            If IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0) = OutputFlag.AlarmFlag Then
                 combs1(index).SelectedIndex = 0
             Else
                 combs1(index).SelectedIndex = IndataConfig_SYDETIX(Output_Addr_PY + 10 * index + 0)

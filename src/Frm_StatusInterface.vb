@@ -186,7 +186,7 @@ Public Class Frm_StatusInterface
                 ' uses 8112 to 8115.
                 combs1(index).SelectedIndex = Define.IndataConfig_SYDETIX(8051 + 4 * index + 2)
                 combs3(index).SelectedIndex = Define.IndataConfig_SYDETIX(8051 + 4 * index + 3)
-                If Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = 500 Then
+                If Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = Define.OutputFlag.AlarmFlag Then
                     RBS1(index).Checked = True
                     ' The helper is called directly because no CheckedChanged event fires when the
                     ' button was already checked, and the output list must still be refilled for
@@ -220,7 +220,7 @@ Public Class Frm_StatusInterface
                 ' In function mode the +4 word is left unchanged, so a channel switched back to
                 ' alarm gets its earlier alarm output again.
                 If RBS1(index).Checked Then
-                    Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = 500
+                    Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = Define.OutputFlag.AlarmFlag
                     ' The alarm output goes to the +4 word because the +1 word must keep the 500
                     ' marker.
                     Define.IndataConfig_SYDETIX(8051 + 4 * index + 4) = combs2(index).SelectedIndex
@@ -391,7 +391,7 @@ Public Class Frm_StatusInterface
             AddComboItem(combs2(index), Output_BC_C, Output_BC_E)
             ' This reads the stored word, not the screen. Right after a switch from alarm, the
             ' word still holds 500, which is not a function index, so entry 0 is chosen.
-            If Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = 500 Then
+            If Define.IndataConfig_SYDETIX(8051 + 4 * index + 1) = Define.OutputFlag.AlarmFlag Then
                 combs2(index).SelectedIndex = 0
             Else
                 combs2(index).SelectedIndex = Define.IndataConfig_SYDETIX(8051 + 4 * index + 1)

@@ -151,7 +151,7 @@ Public Class PagesTests
         Output_Frm_Num = 17
         ' DO3 is stored as an alarm output whose alarm choice is 1: switching it to function opens
         ' no dialog.
-        IndataConfig_SYDETIX(4494 + 20) = 500
+        IndataConfig_SYDETIX(4494 + 20) = OutputFlag.AlarmFlag
         IndataConfig_SYDETIX(4494 + 20 + 3) = 1
         Using page As New Frm_Output_Exp
             page.Show()
