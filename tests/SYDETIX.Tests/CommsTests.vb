@@ -55,7 +55,7 @@ Public Class CommsTests
         Assert.Equal(Info(info_Text.未连接), Main.ToolStripStatusLabel2.Text)
     End Sub
 
-    ' J5, J6 and 11.5: Write Config sends exactly the edited words, and the name of AIN8 module 2's
+    ' Write Config sends exactly the edited words, and the name of AIN8 module 2's
     ' first sensor by its own in-use word (5014), not module 1's (4654, 0 here).
     <Fact>
     Public Sub WriteConfigChangesExactlyTheEditedWords()
@@ -125,7 +125,7 @@ Public Class CommsTests
         Assert.Equal(1, CancelFlag)
     End Sub
 
-    ' 11.6: an MIO14's configuration is read into and written from the MIO14 tables.
+    ' An MIO14's configuration is read into and written from the MIO14 tables.
     <Fact>
     Public Sub Mio14ConfigReadAndWriteUseTheMio14Tables()
         Main()
@@ -144,7 +144,7 @@ Public Class CommsTests
         Assert.Equal(1, InData(MIO14_Config.CAN通信波特率))
     End Sub
 
-    ' 11.4: a failed first block (and a failed MIO14 block) fails the read; USB has no device here.
+    ' A failed first block (and a failed MIO14 block) fails the read; USB has no device here.
     <Fact>
     Public Sub ReadModConfigFailsWhenItsFirstBlockFails()
         Define.InitValue(2) = "USB"

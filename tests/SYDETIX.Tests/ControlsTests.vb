@@ -35,7 +35,7 @@ Public Class ControlsTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.14: the overspeed threshold is in 0.1 %, so the stored default 1130 reads 113.0 %
+    ''' The overspeed threshold is in 0.1 %, so the stored default 1130 reads 113.0 %
     ''' and a typed 115.5 stores 1155.
     ''' </summary>
     <Fact>
@@ -121,7 +121,7 @@ Public Class ControlsTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.11: opening and closing the MIO14 speed page keeps the stored alarm types.
+    ''' Opening and closing the MIO14 speed page keeps the stored alarm types.
     ''' </summary>
     <Fact>
     Public Sub Mio14SpeedPageKeepsStoredAlarmTypes()
@@ -135,7 +135,7 @@ Public Class ControlsTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.12: the valid-range bit 0 shown by CheckBox16 survives OK in the output and the
+    ''' The valid-range bit 0 shown by CheckBox16 survives OK in the output and the
     ''' PLC function dialogs, as in their sister dialogs.
     ''' </summary>
     <Fact>

@@ -92,7 +92,7 @@ Public Class MonitorTests
         End Using
     End Sub
 
-    ' J7, 11.16 and 11.15: the log read decodes each record into a row of its own (no new-row line
+    ' The log read decodes each record into a row of its own (no new-row line
     ' takes the last one, which Export would leave out), newest first, and the English header over
     ' word 4 says oil.
     <Fact>
@@ -122,7 +122,7 @@ Public Class MonitorTests
         Page.Close()
     End Sub
 
-    ' J8 and Export: the records read go to the CSV file under their headers; Clear empties the
+    ' Export: the records read go to the CSV file under their headers; Clear empties the
     ' controller's log, and a new read finds none.
     <Fact>
     Public Sub EventLogExportsItsRecordsAndClears()
@@ -151,7 +151,7 @@ Public Class MonitorTests
         IO.File.Delete(FileName)
     End Sub
 
-    ' 11.10: MIO14_JianKong word 6 is the software version and word 7 the hardware version.
+    ' MIO14_JianKong word 6 is the software version and word 7 the hardware version.
     <Fact>
     Public Sub RPU560DataShowsEachVersionBesideItsName()
         ControlType = 570

@@ -126,7 +126,7 @@ Public Class PagesTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.13: the Default of a 0-5 V curve is 0-5.0 V, stored in 0.1 V as 0 and 50.
+    ''' The Default of a 0-5 V curve is 0-5.0 V, stored in 0.1 V as 0 and 50.
     ''' </summary>
     <Fact>
     Public Sub CurveDefaultOfAVoltageSensorIsZeroToFiveVolts()
@@ -174,7 +174,7 @@ Public Class PagesTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.9: the BC and status pages relabel entry 1 on their own copies of the output lists.
+    ''' The BC and status pages relabel entry 1 on their own copies of the output lists.
     ''' </summary>
     <Fact>
     Public Sub BcAndStatusPagesLeaveTheOutputListsAlone()

@@ -27,7 +27,7 @@ Public Class PlcTests
     End Sub
 
     ''' <summary>
-    ''' Issue 11.17: a count above the 800 rows of PLC_Logic_Data is rejected and the count read
+    ''' A count above the 800 rows of PLC_Logic_Data is rejected and the count read
     ''' before stays, so saving or writing the program does not run past row 799.
     ''' </summary>
     <Fact>
@@ -83,8 +83,8 @@ Public Class PlcTests
     End Sub
 
     ''' <summary>
-    ''' Dragging an OUT node onto another moves it behind that one with all its values (issue
-    ''' 11.17: CopyNodeTo kept no parameter address or value), and Delete removes the current node.
+    ''' Dragging an OUT node onto another moves it behind that one with all its values (its
+    ''' parameter address and value included), and Delete removes the current node.
     ''' </summary>
     <Fact>
     Public Sub AnOUTNodeIsMovedByADragAndDeleted()
