@@ -253,7 +253,7 @@ Partial Public Class FrmMain
    End Sub
 
    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click
-       If MsgBox(Info(info_Text.确定要读取配置吗), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
+       If MsgBox(Info(info_Text.确定要读取配置吗), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(info_Text.警告)) = MsgBoxResult.Ok Then
            ' The read also runs in the polling loop, and WorkNum 4 starts it.
            ComCmd.RConfig = True
            WorkNum = 4
@@ -268,7 +268,7 @@ Partial Public Class FrmMain
    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click, 写入配置WToolStripMenuItem.Click
 
 
-       If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Question, MsgBoxStyle), Info(info_Text.警告)) = MsgBoxResult.Ok Then
+       If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(info_Text.警告)) = MsgBoxResult.Ok Then
            Dim FrmW As New FrmWarning
            ' The warning dialog must set IfWriteConfig to True to allow the write. It is cleared
            ' first so any other way of closing the dialog cancels the write.
