@@ -69,6 +69,7 @@ Public Class Frm_Speed_MIO14
             ' Any stored value other than 1 reads as unchecked.
             CheckBox1.Checked = IIf(IndataConfig_SYDETIX(7327) = 1, True, False)
             EditConfig_12.CValue = IndataConfig_SYDETIX(7328)
+            EditConfig_10.CValue = IndataConfig_SYDETIX(7329)
             EditConfig_16.CValue = IndataConfig_SYDETIX(7330)
             ' A stored index outside the list throws, which skips every field after it; the catch
             ' then shows one message.
@@ -76,6 +77,7 @@ Public Class Frm_Speed_MIO14
 
             CheckBox2.Checked = IIf(IndataConfig_SYDETIX(7333) = 1, True, False)
             EditConfig_13.CValue = IndataConfig_SYDETIX(7334)
+            EditConfig_11.CValue = IndataConfig_SYDETIX(7335)
             EditConfig_17.CValue = IndataConfig_SYDETIX(7336)
             ComboBox2.SelectedIndex = IndataConfig_SYDETIX(7337)
 
@@ -98,11 +100,13 @@ Public Class Frm_Speed_MIO14
             ' threshold, delay and selections.
             IndataConfig_SYDETIX(7327) = IIf(CheckBox1.Checked, 1, 0)
             IndataConfig_SYDETIX(7328) = EditConfig_12.CValue
+            IndataConfig_SYDETIX(7329) = EditConfig_10.CValue
             IndataConfig_SYDETIX(7330) = EditConfig_16.CValue
             IndataConfig_SYDETIX(7331) = ComboBox1.SelectedIndex
 
             IndataConfig_SYDETIX(7333) = IIf(CheckBox2.Checked, 1, 0)
             IndataConfig_SYDETIX(7334) = EditConfig_13.CValue
+            IndataConfig_SYDETIX(7335) = EditConfig_11.CValue
             IndataConfig_SYDETIX(7336) = EditConfig_17.CValue
             IndataConfig_SYDETIX(7337) = ComboBox2.SelectedIndex
 

@@ -121,15 +121,22 @@ Public Class ControlsTests
     End Sub
 
     ''' <summary>
-    ''' Opening and closing the MIO14 speed page keeps the stored alarm types.
+    ''' Opening and closing the MIO14 speed page keeps the stored alarm types, shows the stored
+    ''' return values and keeps a typed one.
     ''' </summary>
     <Fact>
-    Public Sub Mio14SpeedPageKeepsStoredAlarmTypes()
+    Public Sub Mio14SpeedPageKeepsStoredAlarmTypesAndReturnValues()
+        Define.IndataConfig_SYDETIX(7327) = 1
         Define.IndataConfig_SYDETIX(7331) = 1
+        Define.IndataConfig_SYDETIX(7335) = 1070
         Define.IndataConfig_SYDETIX(7337) = 1
         Dim fr As New Frm_Speed_MIO14
         fr.Show()
+        Assert.Equal(107D, fr.EditConfig_11.NumValue.Value)
+        TypeInto(fr.EditConfig_10.NumValue, "112.5")
         fr.Close()
+        Assert.Equal(1125US, Define.IndataConfig_SYDETIX(7329))
+        Assert.Equal(1070US, Define.IndataConfig_SYDETIX(7335))
         Assert.Equal(1US, Define.IndataConfig_SYDETIX(7331))
         Assert.Equal(1US, Define.IndataConfig_SYDETIX(7337))
     End Sub
