@@ -126,7 +126,6 @@ Public Class ControlsTests
     ''' </summary>
     <Fact>
     Public Sub Mio14SpeedPageKeepsStoredAlarmTypesAndReturnValues()
-        Define.IndataConfig_SYDETIX(7327) = 1
         Define.IndataConfig_SYDETIX(7331) = 1
         Define.IndataConfig_SYDETIX(7335) = 1070
         Define.IndataConfig_SYDETIX(7337) = 1
